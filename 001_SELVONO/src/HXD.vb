@@ -1,0 +1,64 @@
+Partial Public Class tbl_mas_Users
+    Public Property UserCode As String
+    Public Property FirstName As String
+    Public Property LastName As String
+    Public Property Password As String
+    ''' <summary>
+    ''' Nothing is a third state besides True and False. A VB If treats Nothing as False, so an
+    ''' unset user counts as inactive there.
+    ''' </summary>
+    Public Property IsActive As Nullable(Of Boolean)
+    Public Property UserGroup As String
+    Public Property APIKey As Nullable(Of Guid)
+    Public Property LineNotifyToken As String
+    Public Property LineBotUserId As String
+
+    ''' <summary>
+    ''' Overridable lets Entity Framework swap in a proxy that loads these on first access. The
+    ''' HashSet initializer means a newly constructed user never has a Nothing collection, so Add
+    ''' works before any save.
+    ''' </summary>
+    Public Overridable Property tbl_mas_PermissionUser As ICollection(Of tbl_mas_PermissionUser) = New HashSet(Of tbl_mas_PermissionUser)
+    Public Overridable Property tbl_mas_UserGroups As tbl_mas_UserGroups
+    Public Overridable Property tbl_trx_Issue As ICollection(Of tbl_trx_Issue) = New HashSet(Of tbl_trx_Issue)
+    Public Overridable Property tbl_trx_Receive As ICollection(Of tbl_trx_Receive) = New HashSet(Of tbl_trx_Receive)
+
+End Class
+
+Partial Public Class tbl_mas_Warehouse
+    Public Property WhouseCode As String
+    Public Property WhouseName As String
+    Public Property Address1 As String
+    Public Property Address2 As String
+    Public Property City As String
+    Public Property Province As String
+    Public Property Country As String
+    Public Property Telephone As String
+    Public Property Fax As String
+    Public Property Email As String
+    Public Property WebSite As String
+    Public Property Remark As String
+    Public Property EXT01 As String
+    Public Property EXT02 As String
+    Public Property EXT03 As Nullable(Of Decimal)
+    Public Property EXT04 As Nullable(Of Decimal)
+    ''' <summary>
+    ''' A VB If treats Nothing as False here too.
+    ''' </summary>
+    Public Property DefaultWarehouse As Nullable(Of Boolean)
+    Public Property IsActive As Nullable(Of Boolean)
+    Public Property CreateDate As Nullable(Of Date)
+    Public Property LastUpdateDate As Nullable(Of Date)
+    Public Property CreateBy As String
+    Public Property LastUpdateBy As String
+
+    ''' <summary>
+    ''' As with users, these collections start empty rather than Nothing, and Overridable allows
+    ''' lazy loading.
+    ''' </summary>
+    Public Overridable Property tbl_mas_Locations As ICollection(Of tbl_mas_Locations) = New HashSet(Of tbl_mas_Locations)
+    Public Overridable Property tbl_trx_Issue As ICollection(Of tbl_trx_Issue) = New HashSet(Of tbl_trx_Issue)
+    Public Overridable Property tbl_trx_Receive As ICollection(Of tbl_trx_Receive) = New HashSet(Of tbl_trx_Receive)
+    Public Overridable Property tbl_trx_TransactionHistory As ICollection(Of tbl_trx_TransactionHistory) = New HashSet(Of tbl_trx_TransactionHistory)
+
+End Class
