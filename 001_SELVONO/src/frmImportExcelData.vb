@@ -555,7 +555,7 @@ Public Class frmImportExcelData
     ''' </summary>
     Private Sub releaseObject(ByVal obj As Object)  'Resource management
         Try
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(obj)
+            If System.Runtime.InteropServices.Marshal.IsComObject(obj) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(obj)
             obj = Nothing
         Catch ex As Exception
             obj = Nothing
