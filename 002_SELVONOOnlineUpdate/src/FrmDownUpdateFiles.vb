@@ -43,7 +43,7 @@ Public Class FrmDownUpdateFiles
 
     Private m_update_service As SELRETORControlService.OnlineUpdateServiceClient
     Private m_currentUpdateHeader As SELRETORControlService.VersionUpdateInfoDataContract
-    Private m_connectionURL As String = "http://updateclient.example/OnlineUpdateService.svc"
+    Private m_connectionURL As String = System.Configuration.ConfigurationManager.AppSettings("OnlineUpdateServiceURL")
     Private m_ApplicationId As String
     Private m_ApplicationPath As String
 

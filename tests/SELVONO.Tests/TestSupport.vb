@@ -1,0 +1,90 @@
+Imports System.IO
+
+''' <summary>
+''' A fresh database from the shipped schema script for each test, and a way to run the forms' own code
+''' while a WinForms timer answers every MessageBox (Mono shows it as a MessageBoxForm in OpenForms).
+''' </summary>
+Public Module TestSupport
+
+    ''' <summary>Builds a new database file with sqlite3 and points the program at it through ConfigurationLocal.</summary>
+    Public Function NewDatabase() As String
+        Dim folder = Path.Combine(Path.GetTempPath(), "selvono-tests", Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(folder)
+        Dim file = Path.Combine(folder, "DATABASE.sdf")
+        Dim script = Path.Combine(Path.GetDirectoryName(GetType(TestSupport).Assembly.Location), "schema.sql")
+        Dim psi As New ProcessStartInfo("sqlite3", """" & file & """") With {
+            .RedirectStandardInput = True, .RedirectStandardError = True, .UseShellExecute = False}
+        Using p = Process.Start(psi)
+            p.StandardInput.Write(IO.File.ReadAllText(script))
+            p.StandardInput.Close()
+            p.WaitForExit()
+            If p.ExitCode <> 0 Then Throw New Exception(p.StandardError.ReadToEnd)
+        End Using
+        Dim config As New ConfigurationLocal
+        config.database_path = file
+        config.SaveConfigAndReload()
+        setDatabasePath()
+        setSQLConnection()
+        Return file
+    End Function
+
+    ''' <summary>Stores the program's own trial key, as frmActivate does for it.</summary>
+    Public Sub ActivateTrial()
+        Call New ConfigurationLocal().SaveActivateKey(g_serialnumber_trial)
+    End Sub
+
+    ''' <summary>Pumps messages until the condition holds; False after the timeout.</summary>
+    Public Function WaitUntil(condition As Func(Of Boolean), Optional seconds As Integer = 30) As Boolean
+        Dim deadline = DateTime.Now.AddSeconds(seconds)
+        While DateTime.Now < deadline
+            Application.DoEvents()
+            If condition() Then Return True
+            Threading.Thread.Sleep(20)
+        End While
+        Return condition()
+    End Function
+
+    ''' <summary>
+    ''' Runs the action; every MessageBox shown meanwhile is answered with the button whose text is
+    ''' answer. Returns the texts of the boxes (caption and message) in order.
+    ''' </summary>
+    Public Function Answering(action As Action, Optional answer As String = "OK") As List(Of String)
+        Dim seen As New List(Of String)
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                    If f.GetType.Name <> "MessageBoxForm" OrElse Not f.Visible Then Continue For
+                    Dim buttons = f.Controls.OfType(Of Button).ToList
+                    Dim pick = If(buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = answer), buttons.FirstOrDefault)
+                    seen.Add(f.Text & ": " & MessageOf(f))
+                    If pick IsNot Nothing Then pick.PerformClick() Else f.Close()
+                Next
+            End Sub
+        timer.Start()
+        Try
+            action()
+            WaitUntil(Function() False, 1)
+        Finally
+            timer.Stop()
+            timer.Dispose()
+        End Try
+        Return seen
+    End Function
+
+    Private Function MessageOf(box As Form) As String
+        Dim field = box.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If field IsNot Nothing Then Return CStr(field.GetValue(box))
+        Return ""
+    End Function
+
+    ''' <summary>Closes every open form, so the next test starts with none.</summary>
+    Public Sub CloseAllForms()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            Try
+                f.Dispose()
+            Catch
+            End Try
+        Next
+    End Sub
+End Module
