@@ -49,6 +49,7 @@ Public Class ConfigurationLocal
             ' ConfigurationManager.AppSettings is cached. Without this refresh, LoadConfigSetting
             ' would read the old values.
             ConfigurationManager.RefreshSection(__config.AppSettings.SectionInformation.Name)
+            ReloadAppSettings()
 
             'Refresh config
             LoadConfigSetting()
@@ -99,6 +100,7 @@ Public Class ConfigurationLocal
             __settings(Me.m_ActivateKey).Value = pSerialNumber
             __config.Save(ConfigurationSaveMode.Modified)
             ConfigurationManager.RefreshSection(__config.AppSettings.SectionInformation.Name)
+            ReloadAppSettings()
         Catch ex As Exception
             Throw ex
         End Try

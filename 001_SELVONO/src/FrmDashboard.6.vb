@@ -126,7 +126,7 @@ Partial Public Class FrmDashboard
 
     End Sub
 
-    Private Sub cmnRefresh_Click(sender As Object, e As EventArgs)
+    Private Sub cmnRefresh_Click(sender As Object, e As EventArgs) Handles cmnRefresh.Click
 
         Try
             Me.init()

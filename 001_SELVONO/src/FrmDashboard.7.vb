@@ -53,7 +53,7 @@ Partial Public Class FrmDashboard
 
     End Sub
 
-    Private Sub rgvMaximun_CommandCellClick(sender As Object, e As GridViewCellEventArgs)
+    Private Sub rgvMaximun_CommandCellClick(sender As Object, e As GridViewCellEventArgs) Handles rgvMaximun.CommandCellClick
         Try
             Cursor.Current = Cursors.WaitCursor
             If rgvMaximun.CurrentColumn.Name = "Item" Then

@@ -968,5 +968,75 @@ Partial Public Class FrmDashboard
     Private m_const_series1_color As Color
     Private m_const_series2_color As Color
 
+    Private Sub FrmDashboard_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Try
+            ' Offsets are added to today: -30 looks back thirty days, -6 gives seven dates.
+            m_const_lastBestSellerDay = -30
+            m_const_lastTransactionDay = -6
+            m_itemdescription_length = 20
+            m_prefix_BTH = "฿ "
+            m_const_series1_color = Color.FromArgb(0, 122, 204)
+            m_const_series2_color = Color.FromArgb(238, 83, 21)
+
+            Call init()
+
+            If bw.IsBusy <> True Then
+                Call StartWaiting()
+                bw.RunWorkerAsync()
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        End Try
+    End Sub
+
+    Private Sub bw_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs)
+        Try
+            ' A fresh context each run, so a refresh reads what other screens saved since the last one.
+            m_context = New DataEntities
+            Dim whouseCode As String = g_current_warehouse.WhouseCode
+
+            m_items = m_context.tbl_mas_items
+            m_inventories = m_context.tbl_trx_Inventory.Where(Function(element) element.WhouseCode = whouseCode)
+            m_issues = m_context.tbl_trx_Issue.Where(Function(element) element.WhouseCode = whouseCode)
+            m_receives = m_context.tbl_trx_Receive.Where(Function(element) element.WhouseCode = whouseCode)
+
+            Call sum_invent()
+            Call get_item_minimum()
+            Call get_item_maximum()
+            m_piedata_seller_itemgroup = getPieDataBestSeller_ItemGroup()
+            m_piedata_seller_item = getPieDataBestSeller_Item()
+            Call load_list_received()
+            Call load_list_issued()
+            Call getLastTransaction_Date()
+        Catch ex As Exception
+            Throw ex
+        End Try
+    End Sub
+
+    Private Sub bw_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
+        Try
+            Call StopWaiting()
+            If e.Error IsNot Nothing Then
+                MessageBox.Show(e.Error.Message & vbCrLf & "โหลดข้อมูลหน้าหลักไม่สำเร็จ!", "ตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
+                Exit Sub
+            End If
+
+            lblInventSumQuantity.Text = m_sum_invent_quantity.GetValueOrDefault(0).ToString("#,##0.##")
+            lblInventSumSaleValue.Text = m_sum_invent_saleValue.GetValueOrDefault(0).ToString("#,##0.00")
+            lblInventSumCostUnit.Text = m_sum_invnet_cost.GetValueOrDefault(0).ToString("#,##0.00")
+            lblInventSumSaleToday.Text = m_prefix_BTH & m_sum_invent_SaleToday.GetValueOrDefault(0).ToString("#,##0.00")
+            lblDiscount.Text = m_prefix_BTH & m_sum_invent_discount.GetValueOrDefault(0).ToString("#,##0.00")
+
+            rgvMinimum.DataSource = m_list_minimun
+            rgvMaximun.DataSource = m_list_maximum
+
+            ' LoadPieBestSeller_ItemGroup adds its series without clearing, so a refresh drops the old pie first.
+            RadChartView_BestSellersGroup.Series.Clear()
+            Call LoadPieBestSeller_ItemGroup()
+            Call LoadChartBestSeller_Item()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        End Try
+    End Sub
 
 End Class

@@ -271,7 +271,7 @@ Public Class FrmDataManagement
             Dim m_ea As New tbl_mas_Units()
             With m_ea
                 .UnitCode = "EA"
-                .UnitCode = "ชิ้น"
+                .Description = "ชิ้น"
                 .IsActive = True
                 .CreateBy = SELRETORCurrentUser.UserCode
                 .CreateDate = Now
@@ -285,7 +285,7 @@ Public Class FrmDataManagement
             Dim m_box As New tbl_mas_Units()
             With m_box
                 .UnitCode = "BOX"
-                .UnitCode = "กล่อง"
+                .Description = "กล่อง"
                 .IsActive = True
                 .CreateBy = SELRETORCurrentUser.UserCode
                 .CreateDate = Now
@@ -300,7 +300,7 @@ Public Class FrmDataManagement
             Dim m_set As New tbl_mas_Units()
             With m_set
                 .UnitCode = "SET"
-                .UnitCode = "ชุด"
+                .Description = "ชุด"
                 .IsActive = True
                 .CreateBy = SELRETORCurrentUser.UserCode
                 .CreateDate = Now

@@ -22,7 +22,7 @@ Module OnlineUpdate
 
             ' Argument order is application ID, path, the three version numbers, file name, then
             ' process ID.
-            System.Diagnostics.Process.Start(System.Windows.Forms.Application.StartupPath + "\SELVONO.OnlineUpdate.exe", modUtils.SELRETORCurrentApplicationId & " " & vSTARTUP_PATH & " " & vAppmajor & " " & vAppminor & " " & vApprevision & " " & vAppFilename & " " & vLocalIdProcess)
+            System.Diagnostics.Process.Start(System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "SELVONO.OnlineUpdate.exe"), modUtils.SELRETORCurrentApplicationId & " " & vSTARTUP_PATH & " " & vAppmajor & " " & vAppminor & " " & vApprevision & " " & vAppFilename & " " & vLocalIdProcess)
         Catch ex As Exception
             Throw ex
         End Try

@@ -136,11 +136,9 @@ Public Class Printing
                 ' ReportClientDocument are bound at run time, and both report classes must expose
                 ' them.
                 Dim rptDoc As CrystalDecisions.ReportAppServer.ClientDoc.ISCDReportClientDocument = lisReportDocument.ReportClientDocument
-                Dim prtDoc As New System.Drawing.Printing.PrintDocument
                 Dim TObjPrintOptions As CrystalDecisions.ReportAppServer.Controllers.PrintReportOptions = New CrystalDecisions.ReportAppServer.Controllers.PrintReportOptions()
                 Dim PrintObjOptions As CrystalDecisions.ReportAppServer.ReportDefModel.PrintOptions = New CrystalDecisions.ReportAppServer.ReportDefModel.PrintOptions
 
-                prtDoc.PrinterSettings.PrinterName = globalConfig.printer_slip
                 ' The slip printer name is set on both the page options and the print request, so
                 ' both point at the same device.
                 PrintObjOptions.PrinterName = globalConfig.printer_slip

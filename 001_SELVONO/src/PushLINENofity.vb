@@ -18,7 +18,7 @@ Public Module PushLINENofity
             ' Off so the body goes out with the headers instead of waiting for a 100-Continue
             ' reply.
             System.Net.ServicePointManager.Expect100Continue = False
-            Dim request As HttpWebRequest = HttpWebRequest.Create("https://notify-api.line.me/api/notify")
+            Dim request As HttpWebRequest = HttpWebRequest.Create(System.Configuration.ConfigurationManager.AppSettings("LineNotifyURL"))
             Dim postData As String = String.Format("message={0}", WebUtility.UrlEncode(pMessage))
 
             Dim data As Byte() = Text.Encoding.UTF8.GetBytes(postData)

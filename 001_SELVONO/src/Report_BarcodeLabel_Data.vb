@@ -13,19 +13,14 @@ Public Class Report_BarcodeLabel_Data
     Public BarcodeImage As Byte()
 
     ''' <summary>
-    ''' A blank Barcode falls back to ItemCode, the value a new item gets as its barcode. A missing
-    ''' price prints as 0.
+    ''' A missing price prints as 0.
     ''' </summary>
     Public Function fillData(ByVal pItem As tbl_mas_items) As Report_BarcodeLabel_Data
         Try
             Dim data As New Report_BarcodeLabel_Data
             With data
                 .ItemCode = pItem.ItemCode
-                If pItem.Barcode Is Nothing OrElse pItem.Barcode.Trim = "" Then
-                    .Barcode = pItem.ItemCode
-                Else
-                    .Barcode = pItem.Barcode.Trim
-                End If
+                .Barcode = pItem.Barcode
                 .ItemDescription = pItem.ItemDescription1
                 .PriceUnit = pItem.PriceUnit.GetValueOrDefault(0)
 

@@ -454,7 +454,7 @@ Public Class frmImportExcelData
     Private Function validateData() As Boolean
         Try
             If rgvDataImport.RowCount = 0 Then
-                MessageBox.Show("ไม่พบข้อมูลในตาราง", "ตรวจสอล", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
+                MessageBox.Show("ไม่พบข้อมูลในตาราง", "ตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
                 Return False
             End If
 

@@ -17,6 +17,55 @@ Partial Public Class frmMasterItem
     End Property
 
     ''' <summary>
+    ''' The item saved while the form was open as a dialog; Nothing until a save.
+    ''' </summary>
+    Public ReadOnly Property return_Item() As tbl_mas_items
+        Get
+            Return _return_Item
+        End Get
+    End Property
+
+    Private Sub checkPermission()
+        Try
+            If SELRETORCurrentUser.UserGroup.ToUpper.Trim = g_usergroup_admin Then Exit Sub
+            Dim objPermission As tbl_mas_PermissionUser = (From elem In SELRETORCurrentUserPerssmion
+                                                           Where elem.tbl_mas_PermissionFunction.FuntionID.ToUpper.Trim = Me.Name.ToUpper.Trim
+                                                           Select elem).FirstOrDefault
+            If objPermission Is Nothing Then
+                MessageBox.Show("ไม่พบการกำหนดสิทธิ์การใช้งานของฟังก์ชันนี้", "ติดต่อผู้ดูแลระบบ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+                Me.Close()
+                Return
+            End If
+            If objPermission.IsAccess = False Then
+                MessageBox.Show("ไมพบสิทธิ์การเข้าใช้งานฟังก์ชันนี้", "ตรวจสอบสิทธิ์การเข้าถึง", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+                Me.Close()
+                Return
+            End If
+            If objPermission.IsModify = False Then
+                RadPanelModify.Visible = False
+            Else
+                RadPanelModify.Visible = True
+            End If
+        Catch ex As Exception
+            Throw ex
+        End Try
+    End Sub
+
+    Private Sub frmMasterItem_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Try
+            Cursor.Current = Cursors.WaitCursor
+            LoadUnit()
+            BindingData(_param_Item)
+            If isOpenAsDialog Then btnBrowseProductCode.Visible = False
+            checkPermission()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        Finally
+            Cursor.Current = Cursors.Default
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Fills rdUnitCode with the active units: the list shows Description and SelectedValue is
     ''' UnitCode.
     ''' </summary>
@@ -33,9 +82,8 @@ Partial Public Class frmMasterItem
     End Sub
 
     ''' <summary>
-    ''' Shows an item on the form. Nothing clears the form for a new item. A stored item goes into
-    ''' txtItemCode.Tag and its code box is locked, so validateDataSaved skips the duplicate check
-    ''' and saveSOData updates it.
+    ''' Nothing clears the form for a new item. A stored item goes into txtItemCode.Tag and its
+    ''' code box is locked, so validateDataSaved skips the duplicate check and saveSOData updates it.
     ''' </summary>
     Private Sub BindingData(ByVal pObject As tbl_mas_items)
         Try
@@ -44,7 +92,6 @@ Partial Public Class frmMasterItem
                 ' only generates for a new item.
                 txtItemCode.Tag = Nothing
                 txtItemCode.Enabled = True
-                txtItemCode.ReadOnly = True
                 txtItemCode.Text = "Automatic"
                 txtItemDescription1.Text = ""
                 txtItemDescription2.Text = ""
@@ -70,8 +117,7 @@ Partial Public Class frmMasterItem
                 panelQuantity.Enabled = True
                 rgvStockBalance.DataSource = Nothing
                 lblShowAddNew.Visible = True
-                lblDisplayCancelled.Visible = False
-                lblMessageGenerateCode.Text = ""
+                generateProductCode()
                 Return
             End If
 
@@ -129,7 +175,6 @@ Partial Public Class frmMasterItem
                                           Select Location = element.LocationCode, Onhand = element.OnhandQty).ToList()
 
             lblShowAddNew.Visible = False
-            lblDisplayCancelled.Visible = Not pObject.IsActive.GetValueOrDefault(False)
             lblMessageGenerateCode.Text = ""
         Catch ex As Exception
             Throw ex
@@ -137,16 +182,13 @@ Partial Public Class frmMasterItem
     End Sub
 
     ''' <summary>
-    ''' For a new item whose code is automatic (the code box is read-only or still shows
-    ''' "Automatic"), the code is the item group code followed by a 4-digit running number one past
-    ''' the highest such code stored, for example group "A01" with "A010007" stored gives
-    ''' "A010008". Without a group the code is left as it is and lblMessageGenerateCode asks for
-    ''' one. A stored item or a code typed by hand is never changed.
+    ''' A new item whose code is left to the program (the code box is read-only or still shows
+    ''' "Automatic") gets its item group code followed by a 4-digit running number, numbered the way
+    ''' GenerateOrderNumber numbers documents. Without a group lblMessageGenerateCode asks for one.
     ''' </summary>
     Private Sub generateProductCode()
         Try
             lblMessageGenerateCode.Text = ""
-
             If txtItemCode.Tag IsNot Nothing Then Exit Sub
             If txtItemCode.ReadOnly = False And txtItemCode.Text.Trim <> "Automatic" Then Exit Sub
 
@@ -157,20 +199,55 @@ Partial Public Class frmMasterItem
             End If
 
             Dim prefix As String = group.ItemGroupCode.Trim
-            Dim codeLength As Integer = prefix.Length + 4
-            Dim codes = m_context.tbl_mas_items.Where(Function(element) element.ItemCode.StartsWith(prefix) And element.ItemCode.Length = codeLength).Select(Function(element) element.ItemCode).ToList()
-
+            Dim lastCode As String = m_context.tbl_mas_items.Where(Function(element) element.ItemCode.StartsWith(prefix) And element.ItemCode.Length = prefix.Length + 4).OrderByDescending(Function(element) element.ItemCode).Select(Function(element) element.ItemCode).FirstOrDefault
             Dim lastNo As Integer = 0
-            For Each code In codes
-                Dim no As Integer
-                If Integer.TryParse(code.Substring(prefix.Length), no) AndAlso no > lastNo Then
-                    lastNo = no
-                End If
-            Next
-
+            If lastCode IsNot Nothing Then Integer.TryParse(lastCode.Substring(prefix.Length), lastNo)
             txtItemCode.Text = prefix & (lastNo + 1).ToString.PadLeft(4, "0"c)
         Catch ex As Exception
             Throw ex
+        End Try
+    End Sub
+
+    Private Sub btnBrowseProductCode_Click(sender As Object, e As EventArgs) Handles btnBrowseProductCode.Click
+        Try
+            Cursor.Current = Cursors.WaitCursor
+            Dim frmSearch As New frmSearchData
+            Dim fields As New List(Of FieldInfoSearch)
+            fields.Add(New FieldInfoSearch(New GridViewTextBoxColumn With {.Name = "ItemCode", .FieldName = "ItemCode", .HeaderText = "รหัสสินค้า", .TextAlignment = ContentAlignment.MiddleLeft, .Width = 120, .IsVisible = True}))
+            fields.Add(New FieldInfoSearch(New GridViewTextBoxColumn With {.Name = "Barcode", .FieldName = "Barcode", .HeaderText = "บาร์โค้ด", .TextAlignment = ContentAlignment.MiddleLeft, .Width = 120, .IsVisible = True}))
+            fields.Add(New FieldInfoSearch(New GridViewTextBoxColumn With {.Name = "ItemDescription1", .FieldName = "ItemDescription1", .HeaderText = "ชื่อสินค้า", .TextAlignment = ContentAlignment.MiddleLeft, .Width = 250, .IsVisible = True}))
+            fields.Add(New FieldInfoSearch(New GridViewTextBoxColumn With {.Name = "IsActive", .FieldName = "IsActive", .HeaderText = "สถานะ", .TextAlignment = ContentAlignment.MiddleLeft, .Width = 150, .IsVisible = False}))
+            frmSearch.SelectColumn = fields
+            frmSearch.ObjectDataSource = m_context.tbl_mas_items.ToList()
+            frmSearch.FormCaption = "ค้นหาสินค้า"
+            frmSearch.StartPosition = FormStartPosition.CenterScreen
+            If frmSearch.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                Cursor.Current = Cursors.WaitCursor
+                If frmSearch.ObjectSelected IsNot Nothing Then BindingData(frmSearch.ObjectSelected)
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        Finally
+            Cursor.Current = Cursors.Default
+        End Try
+    End Sub
+
+    Private Sub btnNewOrder_Click(sender As Object, e As EventArgs) Handles btnNewOrder.Click
+        Try
+            Cursor.Current = Cursors.WaitCursor
+            BindingData(Nothing)
+            m_context = New DataEntities
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        Finally
+            Cursor.Current = Cursors.Default
+        End Try
+    End Sub
+
+    Private Sub chkActive_ToggleStateChanged(sender As Object, args As StateChangedEventArgs) Handles chkActive.ToggleStateChanged
+        Try
+            lblDisplayCancelled.Visible = Not chkActive.Checked
+        Catch ex As Exception
         End Try
     End Sub
 

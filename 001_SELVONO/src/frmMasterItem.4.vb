@@ -106,7 +106,7 @@ Partial Public Class frmMasterItem
         End Try
     End Sub
 
-    Private Sub lblResetCostAvg_Click(sender As Object, e As EventArgs)
+    Private Sub lblResetCostAvg_Click(sender As Object, e As EventArgs) Handles lblResetCostAvg.Click
         Try
             Cursor.Current = Cursors.WaitCursor
             If MessageBox.Show("ต้องรีเซ็ตราคาทุนเฉลี่ยเท่ากับ ราคาทุนปกติ ใช่หรือไม่?", "ยืนยัน", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
@@ -121,7 +121,7 @@ Partial Public Class frmMasterItem
         End Try
     End Sub
 
-    Private Sub btnRefresh_Click(sender As Object, e As EventArgs)
+    Private Sub btnRefresh_Click(sender As Object, e As EventArgs) Handles btnRefresh.Click
         Try
             Cursor.Current = Cursors.WaitCursor
             ' A fresh context discards entities cached by the old one, so the query reads current
@@ -137,7 +137,7 @@ Partial Public Class frmMasterItem
         End Try
     End Sub
 
-    Private Sub lblRefreshUnit_Click(sender As Object, e As EventArgs)
+    Private Sub lblRefreshUnit_Click(sender As Object, e As EventArgs) Handles lblRefreshUnit.Click
         Try
             Cursor.Current = Cursors.WaitCursor
             ' The selection is captured before LoadUnit so the same unit can be reselected once

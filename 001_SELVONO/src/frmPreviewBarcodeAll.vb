@@ -192,7 +192,7 @@ Public Class frmPreviewBarcodeAll
             ' This grid is never shown. It only serves as the source for the Excel export.
             Dim dataGrid As RadGridView = New RadGridView()
             dataGrid.AutoGenerateColumns = False
-            dataGrid.Columns.Add(New GridViewTextBoxColumn() With {.Name = "ItemCode", .HeaderText = "รหัสสินค้/บาร์โค้ด", .Width = 120})
+            dataGrid.Columns.Add(New GridViewTextBoxColumn() With {.Name = "ItemCode", .HeaderText = "รหัสสินค้า/บาร์โค้ด", .Width = 120})
             dataGrid.Columns.Add(New GridViewTextBoxColumn() With {.Name = "ItemDescription1", .HeaderText = "ชื่อสินค้า", .Width = 200})
             dataGrid.Columns.Add(New GridViewTextBoxColumn() With {.Name = "ItemDescription2", .HeaderText = "รายละเอียด", .Width = 180})
             dataGrid.Columns.Add(New GridViewTextBoxColumn() With {.Name = "ItemGroupName", .HeaderText = "กลุ่มสินค้า", .Width = 100})

@@ -9,7 +9,16 @@ Public Class frmShowReport
     Public Property ReportInvoice As ReportDocument
 
     Public Sub New()
-        Me.Name = "frmShowReport"
+        InitializeComponent()
+    End Sub
+
+    Private Sub frmShowReport_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Try
+            CrystalReportViewer1.ReportSource = ReportInvoice
+            CrystalReportViewer1.Zoom(1)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        End Try
     End Sub
 
 End Class

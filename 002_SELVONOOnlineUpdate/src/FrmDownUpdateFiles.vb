@@ -422,7 +422,7 @@ Public Class FrmDownUpdateFiles
                             Dim p As Process = New Process
 
                             With processStartInfo
-                                .FileName = m_ApplicationPath & "\" & m_exeFileName
+                                .FileName = Path.Combine(m_ApplicationPath, m_exeFileName)
                             End With
 
                             p = Process.Start(processStartInfo)

@@ -42,4 +42,23 @@ Public Class LoginTests
         Assert.Contains(boxes, Function(b) b.Contains("รหัสผ่านไม่ถูกต้อง"))
         Assert.False(Application.OpenForms.OfType(Of MDI_WMS).Any)
     End Sub
+
+    <Fact>
+    Public Sub OtherLoginRefusals()
+        Using db As New DataEntities
+            db.tbl_mas_Users.Add(New tbl_mas_Users With {.UserCode = "old", .Password = "old", .IsActive = False, .UserGroup = "01"})
+            db.SaveChanges()
+        End Using
+        Dim frm = OpenLogin()
+        Dim boxes As New List(Of String)
+        For Each entry In {({"", "admin"}), ({"admin", ""}), ({"nobody", "admin"}), ({"old", "old"})}
+            frm.txtuser.Text = entry(0)
+            frm.txtpassword.Text = entry(1)
+            boxes.AddRange(Answering(Sub() frm.btnLogon.PerformClick()))
+        Next
+
+        Assert.Equal({"ตรวจสอบ: กรุณาป้อนข้อมูลชื่อผู้ใช้งาน!", "ตรวจสอบ: กรุณาป้อนข้อมูลรหัสผ่าน!",
+                      "ชื่อไม่ถูกต้อง: ชื่อผู้ใช้งานไม่ถูกต้อง กรุณาตรวจสอบ", "หมดอายุ: ชื่อผู้ใช้งานนี้หมดอายุ ไม่สามารถใช้งานได้ กรุณาตรวจสอบ"}, boxes)
+        Assert.False(Application.OpenForms.OfType(Of MDI_WMS).Any)
+    End Sub
 End Class

@@ -6,11 +6,15 @@ Imports System.IO
 ''' </summary>
 Public Module TestSupport
 
-    ''' <summary>Builds a new database file with sqlite3 and points the program at it through ConfigurationLocal.</summary>
+    ''' <summary>
+    ''' Builds a new database file with sqlite3 and points the program at it through ConfigurationLocal.
+    ''' The path stays the same for the whole run: Mono keeps the appSettings it read first.
+    ''' </summary>
     Public Function NewDatabase() As String
-        Dim folder = Path.Combine(Path.GetTempPath(), "selvono-tests", Guid.NewGuid.ToString("N"))
+        Dim folder = Path.Combine(Path.GetTempPath(), "selvono-tests", Process.GetCurrentProcess.Id.ToString)
         Directory.CreateDirectory(folder)
         Dim file = Path.Combine(folder, "DATABASE.sdf")
+        IO.File.Delete(file)
         Dim script = Path.Combine(Path.GetDirectoryName(GetType(TestSupport).Assembly.Location), "schema.sql")
         Dim psi As New ProcessStartInfo("sqlite3", """" & file & """") With {
             .RedirectStandardInput = True, .RedirectStandardError = True, .UseShellExecute = False}

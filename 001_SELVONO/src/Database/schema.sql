@@ -525,7 +525,7 @@ INSERT INTO [tbl_mas_Units] ([UnitCode], [Description], [IsActive], [Remark], [C
 
 -- The one company profile (frmMasterCompany edits it; printing needs it).
 INSERT INTO [tbl_mas_Company] ([CompanyCode], [CompanyName], [CompanyNameEng], [BranchName], [TaxID], [CompanyAddress1], [CompanyAddress2], [AddressThai], [AddressENG], [PostalCode], [Telephone], [Fax], [WebSite], [Facebook], [CompanyContact], [CreateDate], [CreateBy], [LastUpdateDate], [LastUpdateBy])
-VALUES ('001', 'ร้านค้าของฉัน', 'My Shop', 'สำนักงานใหญ่', '', '', '', '', '', '', '', '', '', '', '', datetime('now', 'localtime'), 'admin', datetime('now', 'localtime'), 'admin');
+VALUES ('001', 'ร้านค้าของฉัน', 'My Shop', 'สำนักงานใหญ่', '', '', '', '', '', '', '', '', '', '', 'ร้านค้าของฉัน', datetime('now', 'localtime'), 'admin', datetime('now', 'localtime'), 'admin');
 
 -- User groups; "01" is g_usergroup_admin.
 INSERT INTO [tbl_mas_UserGroups] ([UserGroupCode], [UserGroupName], [IsActive], [Remark], [CreateDate], [CreateBy], [LastUpdateDate], [LastUpdateBy]) VALUES

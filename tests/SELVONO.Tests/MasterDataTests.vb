@@ -1,0 +1,213 @@
+Imports System.Drawing
+
+''' <summary>The master screens of issue 6, each opened from the main window's lists after a login.</summary>
+Public Class MasterDataTests
+    Implements IDisposable
+
+    Public Sub New()
+        NewDatabase()
+        ActivateTrial()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAllForms()
+    End Sub
+
+    Private Function LoginAs(user As String, password As String) As MDI_WMS
+        Dim frm = Application.OpenForms.OfType(Of frmLogin).FirstOrDefault
+        If frm Is Nothing Then frm = New frmLogin
+        frm.Show()
+        Assert.True(WaitUntil(Function() frm.btnLogon.Enabled), "the login never connected")
+        frm.txtuser.Text = user
+        frm.txtpassword.Text = password
+        Answering(Sub() frm.btnLogon.PerformClick())
+        Return Application.OpenForms.OfType(Of MDI_WMS).Single(Function(f) f.Visible)
+    End Function
+
+    ' Picks an entry of one of the main window's lists; the boxes shown meanwhile are answered with OK.
+    Private Function Open(Of T As Form)(list As Telerik.WinControls.UI.RadListControl, index As Integer, Optional boxes As List(Of String) = Nothing) As T
+        Dim seen = Answering(Sub() list.SelectedIndex = index)
+        If boxes IsNot Nothing Then boxes.AddRange(seen)
+        Return Application.OpenForms.OfType(Of T).Where(Function(f) Not f.IsDisposed AndAlso f.Visible).SingleOrDefault
+    End Function
+
+    ' Runs the action while a timer types the filter into the search dialog it opens and picks the current
+    ' row (or cancels when pick is False); returns the rows the filter left.
+    Private Function Searching(action As Action, filter As String, Optional pick As Boolean = True) As Integer
+        Dim rows = -1
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                Dim d = Application.OpenForms.OfType(Of frmSearchData).FirstOrDefault(Function(f) f.Visible)
+                If d Is Nothing Then Return
+                timer.Stop()
+                d.txtSearch.Text = filter
+                rows = d.rgvData.RowCount
+                If pick Then d.btnSelect.PerformClick() Else d.btnCancel.PerformClick()
+            End Sub
+        timer.Start()
+        action()
+        timer.Dispose()
+        Return rows
+    End Function
+
+    Private Function Saving(button As Button) As List(Of String)
+        Return Answering(Sub() button.PerformClick(), "Yes")
+    End Function
+
+    <Fact>
+    Public Sub SearchDialogFiltersPicksAndCancels()
+        Dim frm = Open(Of frmMasterUnit)(LoginAs("admin", "admin").RadListControlMaster, 5)
+        Assert.Equal(1, Searching(Sub() frm.btnBrowseSaleCD.PerformClick(), "bo"))
+        Assert.Equal("BOX", frm.txtUnitCode.Text)
+        Assert.IsType(Of tbl_mas_Units)(frm.txtUnitCode.Tag)
+        Assert.False(frm.txtUnitCode.Enabled)
+        Assert.Equal(0, Searching(Sub() frm.btnBrowseSaleCD.PerformClick(), "zz", False))
+        Assert.Equal(3, Searching(Sub() frm.btnBrowseSaleCD.PerformClick(), "", False))
+        Assert.Equal("BOX", frm.txtUnitCode.Text)
+    End Sub
+
+    <Fact>
+    Public Sub UnitSavesNewAndEditedAndRefusesEmptyOrDuplicateCodes()
+        Dim frm = Open(Of frmMasterUnit)(LoginAs("admin", "admin").RadListControlMaster, 5)
+        frm.txtUnitCode.Text = "PCS"
+        frm.txtUnitName.Text = "Piece"
+        Assert.Contains(Saving(frm.btnSaveOrder), Function(b) b.Contains("PCS  has been saved"))
+        Searching(Sub() frm.btnBrowseSaleCD.PerformClick(), "SET")
+        frm.chkActive.Checked = False
+        Saving(frm.btnSaveOrder)
+        frm.btnNewOrder.PerformClick()
+        frm.txtUnitCode.Text = "EA"
+        frm.txtUnitName.Text = "Again"
+        Assert.Contains(Saving(frm.btnSaveOrder), Function(b) b.Contains("Code นี้มีอยู่ในระบบอยู่แล้ว"))
+        frm.txtUnitCode.Text = " "
+        Assert.Contains(Saving(frm.btnSaveOrder), Function(b) b.Contains("ไม่พบข้อมูล Code"))
+        Dim db As New DataEntities
+        Assert.Equal("Piece", db.tbl_mas_Units.Single(Function(u) u.UnitCode = "PCS").Description)
+        Assert.False(db.tbl_mas_Units.Single(Function(u) u.UnitCode = "SET").IsActive)
+        Assert.Equal("ชิ้น", db.tbl_mas_Units.Single(Function(u) u.UnitCode = "EA").Description)
+    End Sub
+
+    <Fact>
+    Public Sub ItemGroupSavesAndRefusesEmptyNameOrDuplicateCode()
+        Dim frm = Open(Of frmMasterItemGroup)(LoginAs("admin", "admin").RadListControlMaster, 4)
+        frm.txtCode.Text = "01"
+        frm.txtName.Text = "Drinks"
+        Assert.Contains(Saving(frm.btnSaveOrder), Function(b) b.Contains("01  has been saved"))
+        Assert.False(frm.txtCode.Enabled)
+        frm.btnNewOrder.PerformClick()
+        frm.txtCode.Text = "99"
+        frm.txtName.Text = "Again"
+        Assert.Contains(Saving(frm.btnSaveOrder), Function(b) b.Contains("Code นี้มีอยู่ในระบบอยู่แล้ว"))
+        frm.txtCode.Text = "02"
+        frm.txtName.Text = ""
+        Assert.Contains(Saving(frm.btnSaveOrder), Function(b) b.Contains("ไม่พบข้อมูล Name"))
+        Assert.Equal({"01", "99"}, New DataEntities().tbl_mas_ItemGroup.Select(Function(g) g.ItemGroupCode).OrderBy(Function(c) c).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub LocationSavesNewDefaultAndRefusesEmptyOrDuplicateCode()
+        Dim frm = Open(Of frmMasterLocation)(LoginAs("admin", "admin").RadListControlMaster, 2)
+        frm.txtLocationCode.Text = "A01"
+        frm.txtLocationName.Text = "Shelf A"
+        frm.chkDefaultLocation.Checked = True
+        Assert.Contains(Saving(frm.btnSaveOrder), Function(b) b.Contains("A01  บันทึกเรียบร้อย"))
+        frm.btnNewOrder.PerformClick()
+        frm.txtLocationCode.Text = "MAIN"
+        frm.txtLocationName.Text = "Again"
+        Assert.Contains(Saving(frm.btnSaveOrder), Function(b) b.Contains("รหัสที่จัดเก็บนี้ มีอยู่ในระบบอยู่แล้ว"))
+        frm.txtLocationCode.Text = ""
+        Assert.Contains(Saving(frm.btnSaveOrder), Function(b) b.Contains("ไม่พบข้อมูลรหัสที่จัดเก็บ"))
+        Assert.Equal(1, Searching(Sub() frm.btnBrowseLocation.PerformClick(), "shelf"))
+        Assert.Equal("A01", frm.txtLocationCode.Text)
+        Dim rows = New DataEntities().tbl_mas_Locations.Where(Function(l) l.IsDefaultLocation).ToList
+        Assert.Equal("A01", rows.Single.LocationCode)
+    End Sub
+
+    <Fact>
+    Public Sub WarehouseRenamesAndKeepsOneActive()
+        Dim frm = Open(Of frmMasterWarehouse)(LoginAs("admin", "admin").RadListControlMaster, 1)
+        Assert.Equal("WH01", frm.txtWarehouseCode.Text)
+        frm.txtWarehouseName.Text = ""
+        Assert.Contains(Saving(frm.btnSaveOrder), Function(b) b.Contains("ไม่พบข้อมูล Name"))
+        frm.txtWarehouseName.Text = "Main store"
+        frm.chkActive.Checked = False
+        Assert.Contains(Saving(frm.btnSaveOrder), Function(b) b.Contains("ไม่อนุญาติให้ยกเลิกคลังสินค้านี้"))
+        frm.chkActive.Checked = True
+        Assert.Contains(Saving(frm.btnSaveOrder), Function(b) b.Contains("WH01  has been saved"))
+        Assert.Equal("Main store", New DataEntities().tbl_mas_Warehouse.Single.WhouseName)
+    End Sub
+
+    <Fact>
+    Public Sub CompanySavesLogoRotatedThenClearedAndPreviewsItsCard()
+        Dim frm = Open(Of frmMasterCompany)(LoginAs("admin", "admin").RadListControlMaster, 0)
+        frm.txtCompanyName.Text = ""
+        Assert.Contains(Saving(frm.btnSaveUser), Function(b) b.Contains("ไม่พบข้อมูล ชื่อบริษัท/ร้าน"))
+        frm.txtCompanyName.Text = "Shop One"
+        frm.txtContact.Text = "Khun Somchai"
+        frm.pbPictureThumbnail.Tag = imageToByteArray(New Bitmap(40, 20))
+        frm.btnRotageLeft.PerformClick()
+        Assert.Contains(Saving(frm.btnSaveUser), Function(b) b.Contains("บันทึกข้อมูลเรียบร้อย"))
+        Dim company = New DataEntities().tbl_mas_Company.Single
+        Assert.Equal("Shop One", company.CompanyName)
+        Assert.Equal(New Size(20, 40), byteArrayToImage(company.Logo).Size)
+
+        Dim preview As frmPreviewPrintCompany = Nothing
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   preview = Application.OpenForms.OfType(Of frmPreviewPrintCompany).FirstOrDefault(Function(f) f.Visible)
+                                   If preview IsNot Nothing Then timer.Stop() : preview.Close()
+                               End Sub
+        timer.Start()
+        Assert.Empty(Answering(Sub() frm.btnPrintCustomer.PerformClick()))
+        timer.Dispose()
+        Assert.IsType(Of rptCompany)(preview.CrystalReportViewer1.ReportSource)
+
+        frm.btnClearImage.PerformClick()
+        Saving(frm.btnSaveUser)
+        Assert.Null(New DataEntities().tbl_mas_Company.Single.Logo)
+    End Sub
+
+    <Fact>
+    Public Sub UserIsCreatedWithAGroupPickedAndRefusedWithout()
+        Dim frm = Open(Of frmMasterUser)(LoginAs("admin", "admin").RadListControlOption, 1)
+        frm.txtUserCode.Text = "clerk"
+        frm.txtPassword.Text = "pw"
+        frm.txtFirstName.Text = "Somsri"
+        frm.txtLastName.Text = "Jaidee"
+        Assert.Contains(Saving(frm.btnSaveUser), Function(b) b.Contains("ไม่พบข้อมูล User Group."))
+        Assert.Equal(1, Searching(Sub() frm.btnUserGroup.PerformClick(), "ทั่วไป"))
+        Saving(frm.btnSaveUser)
+        Assert.Equal("02", New DataEntities().tbl_mas_Users.Single(Function(u) u.UserCode = "clerk").UserGroup)
+        frm.btnNewUser.PerformClick()
+        Assert.Equal(1, Searching(Sub() frm.btnBrowseProduct.PerformClick(), "ทั่วไป"))
+        Assert.Equal("Somsri", frm.txtFirstName.Text)
+    End Sub
+
+    <Fact>
+    Public Sub SavedRightsDecideWhatAUserMayOpenAndChange()
+        Dim db As New DataEntities
+        db.tbl_mas_Users.Add(New tbl_mas_Users With {.UserCode = "clerk", .Password = "pw", .FirstName = "Somsri", .LastName = "Jaidee", .UserGroup = "02", .IsActive = True})
+        db.SaveChanges()
+        Dim main = LoginAs("admin", "admin")
+        Dim frm = Open(Of frmMasterUserPermission)(main.RadListControlOption, 2)
+        Searching(Sub() frm.btnBrowseProduct.PerformClick(), "clerk")
+        Dim row = Function(id As String) frm.rgvDetails.Rows.First(Function(r) CStr(r.Cells("FunctionID").Value) = id)
+        row("frmMasterUnit").Cells("IsModify").Value = True
+        row("frmMasterItemGroup").Cells("IsAccess").Value = True
+        Saving(frm.btnSavePermission)
+        Assert.True(CBool(row("frmMasterUnit").Cells("IsAccess").Value))
+        Dim company = db.tbl_mas_PermissionFunction.Single(Function(f) f.FuntionID = "frmMasterCompany").ROWID
+        db.tbl_mas_PermissionUser.RemoveRange(db.tbl_mas_PermissionUser.Where(Function(p) p.UserCode = "clerk" AndAlso p.FunctionKey = company))
+        db.SaveChanges()
+        main.btnLogout.PerformClick()
+
+        main = LoginAs("clerk", "pw")
+        Assert.True(Open(Of frmMasterUnit)(main.RadListControlMaster, 5).RadPanelModify.Visible)
+        Assert.False(Open(Of frmMasterItemGroup)(main.RadListControlMaster, 4).RadPanelModify.Visible)
+        Dim boxes As New List(Of String)
+        Assert.Null(Open(Of frmMasterLocation)(main.RadListControlMaster, 2, boxes))
+        Assert.Null(Open(Of frmMasterCompany)(main.RadListControlMaster, 0, boxes))
+        Assert.Equal({"ตรวจสอบสิทธิ์การเข้าถึง: ไมพบสิทธิ์การเข้าใช้งานฟังก์ชันนี้", "ติดต่อผู้ดูแลระบบ: ไม่พบการกำหนดสิทธิ์การใช้งานของฟังก์ชันนี้"}, boxes)
+    End Sub
+End Class
