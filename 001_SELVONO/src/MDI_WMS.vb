@@ -152,7 +152,6 @@ Partial Public Class MDI_WMS
                         If _frmNewActivate.isRefresh = True Then
                             Call DisplayEdtion()
                         End If
-                        _frmNewActivate.Dispose()
                     Catch ex As Exception
                         MsgBox(ex)
                     Finally

@@ -411,9 +411,6 @@ Public Class frmLogin
                             btnReconnect_Click(Nothing, Nothing)
 
                         End If
-                        ' A dialog is disposed once used: under Mono the message boxes it showed belong to it,
-                        ' and finalizing it later brings the program down.
-                        activation.Dispose()
 
                     End If
                 End If
@@ -443,7 +440,6 @@ Public Class frmLogin
             If f.ShowDialog = DialogResult.OK Then
                 btnReconnect_Click(Nothing, Nothing)
             End If
-            f.Dispose()
         Catch ex As Exception
             MsgBox(ex)
         Finally

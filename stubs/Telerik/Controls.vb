@@ -179,6 +179,14 @@ Namespace Global.Telerik.WinControls.UI
         Public Sub New()
             RootElement = New RootRadElement(Me)
         End Sub
+        ' Mono's MessageBox never disposes its box, which this form owns; finalized after this form is gone, the
+        ' box lays this form out again with its fonts already freed and brings the program down.
+        Protected Overrides Sub OnFormClosed(e As FormClosedEventArgs)
+            For Each owned As Form In OwnedForms
+                If Not owned.Visible Then owned.Dispose()
+            Next
+            MyBase.OnFormClosed(e)
+        End Sub
         Public Property ThemeName As String
         <Browsable(False)>
         Public ReadOnly Property RootElement As RootRadElement

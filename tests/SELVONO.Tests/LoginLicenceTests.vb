@@ -78,7 +78,12 @@ Public Class LoginLicenceTests
     End Sub
 
     <Fact>
-    Public Sub ReconnectRetriesAfterTheDatabaseWasMissing()
+    Public Sub ReconnectRetriesAndPreselectsTheLastWarehouse()
+        Using db As New DataEntities
+            db.tbl_mas_Warehouse.Add(New tbl_mas_Warehouse With {.WhouseCode = "WH02", .WhouseName = "Second", .IsActive = True})
+            db.SaveChanges()
+        End Using
+        Global.SELVONO.My.MySettings.Default.LastWarehouseLogin = "WH02"
         Dim moved = g_database_path & ".away"
         File.Move(g_database_path, moved)
         Dim frm As New frmLogin
@@ -92,7 +97,7 @@ Public Class LoginLicenceTests
         File.Move(moved, g_database_path)
         frm.btnReconnect.PerformClick()
         Assert.True(WaitUntil(Function() frm.btnLogon.Enabled AndAlso Not frm.btnReconnect.Visible))
-        Assert.Equal("WH01", CType(frm.rdWarhouse.SelectedValue, tbl_mas_Warehouse).WhouseCode)
+        Assert.Equal("WH02", CType(frm.rdWarhouse.SelectedValue, tbl_mas_Warehouse).WhouseCode)
     End Sub
 
     <Fact>
