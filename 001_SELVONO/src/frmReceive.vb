@@ -42,8 +42,10 @@ Public Class frmReceive
             ElseIf p.IsAccess = False Then
                 MessageBox.Show("ไมพบสิทธิ์การเข้าใช้งานฟังก์ชันนี้", "ตรวจสอบสิทธิ์การเข้าถึง", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
                 Me.Close()
+            ElseIf p.IsModify = False Then
+                btnSave.Visible = False
             Else
-                btnSave.Visible = p.IsModify
+                btnSave.Visible = True
             End If
         Catch ex As Exception
             Throw ex
@@ -209,6 +211,9 @@ Public Class frmReceive
         Try
             Dim tnow = Now
             Dim referNumber = GenerateOrderNumber.Receive()
+            ' A fresh context reads the on-hand as stored now, not as an earlier save of this
+            ' screen left it tracked.
+            m_context = New DataEntities
             Using trx = m_context.Database.BeginTransaction()
                 For Each line In m_lines
                     InsertInventoty_AndTransactionHistory(referNumber, line, tnow)
@@ -217,8 +222,6 @@ Public Class frmReceive
             End Using
             Return referNumber
         Catch ex As Exception
-            ' The rolled-back rows are still tracked as added; a new context forgets them.
-            m_context = New DataEntities
             Throw ex
         End Try
     End Function

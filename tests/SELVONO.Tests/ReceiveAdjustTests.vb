@@ -60,15 +60,14 @@ Public Class ReceiveAdjustTests
         End Using
     End Function
 
-    Private Function ReceiveOf(item As String, location As String, qty As Decimal) As String
+    Private Sub ReceiveOf(item As String, location As String, qty As Decimal)
         Dim frm = OpenTask(Of frmReceive)(5)
         UseLocation(frm, location)
         Scan(frm, item)
         frm.rgvDetails.Rows.First.Cells("ActualQty").Value = qty
-        Dim boxes = Answering(Sub() frm.btnSave.PerformClick(), "Yes")
+        Answering(Sub() frm.btnSave.PerformClick(), "Yes")
         frm.Close()
-        Return String.Join(" | ", boxes)
-    End Function
+    End Sub
 
     <Fact>
     Public Sub ReceiveBooksThreeItemsIntoTwoLocationsUnderOneDocument()
@@ -149,6 +148,23 @@ Public Class ReceiveAdjustTests
     End Sub
 
     <Fact>
+    Public Sub AScreenLeftOpenBooksOnTheStockAsStoredNow()
+        Dim receive = OpenTask(Of frmReceive)(5)
+        Scan(receive, "A001")
+        Answering(Sub() receive.btnSave.PerformClick(), "Yes")
+        Dim adjust = OpenTask(Of frmAdjustment)(9)
+        Scan(adjust, "A001")
+        adjust.rgvDetails.Rows.First.Cells("ActualQty").Value = 5D
+        Answering(Sub() adjust.btnSave.PerformClick(), "Yes")
+
+        Assert.Same(receive, OpenTask(Of frmReceive)(5))
+        Scan(receive, "A001")
+        Answering(Sub() receive.btnSave.PerformClick(), "Yes")
+
+        Assert.Equal(6D, Onhand("A001", "MAIN"))
+    End Sub
+
+    <Fact>
     Public Sub EnquiriesListTheDaysDocumentsAndFilter()
         ReceiveOf("A001", "MAIN", 2)
         ReceiveOf("A002", "B", 3)
@@ -208,7 +224,15 @@ Public Class ReceiveAdjustTests
     End Sub
 
     <Fact>
-    Public Sub OverTheTrialLimitTheScreenCloses()
+    Public Sub OpeningChecksTheRightsAndTheTrialLimit()
+        SELRETORCurrentUserPerssmion.Single(Function(p) p.tbl_mas_PermissionFunction.FuntionID = "frmAdjustment").IsModify = False
+        Dim adjust = OpenTask(Of frmAdjustment)(9)
+        Dim receive = OpenTask(Of frmReceive)(5)
+        Assert.False(adjust.btnSave.Visible)
+        Assert.True(receive.btnSave.Visible)
+        adjust.Close()
+        receive.Close()
+
         UpdateTrialCount_Transaction(g_limit_transaction_trial + 1)
         Dim boxes = Answering(Sub() MOD_MDI_ACTIVE.RadListControlTask.SelectedIndex = 5)
         Assert.Contains(boxes, Function(b) b.Contains("รุ่นทดลองใช้"))
