@@ -101,40 +101,40 @@ Partial Class frmIssueInquiry
         '
         'RadLabel3
         '
-        Me.RadLabel3.Location = New System.Drawing.Point(325, 14)
+        Me.RadLabel3.Location = New System.Drawing.Point(300, 14)
         Me.RadLabel3.Name = "RadLabel3"
         Me.RadLabel3.Text = "เลขที่เอกสาร"
         '
         'txtReferNumber
         '
-        Me.txtReferNumber.Location = New System.Drawing.Point(405, 10)
+        Me.txtReferNumber.Location = New System.Drawing.Point(370, 10)
         Me.txtReferNumber.Name = "txtReferNumber"
-        Me.txtReferNumber.Size = New System.Drawing.Size(150, 24)
+        Me.txtReferNumber.Size = New System.Drawing.Size(110, 24)
         '
         'RadLabel4
         '
-        Me.RadLabel4.Location = New System.Drawing.Point(570, 14)
+        Me.RadLabel4.Location = New System.Drawing.Point(490, 14)
         Me.RadLabel4.Name = "RadLabel4"
         Me.RadLabel4.Text = "สินค้า"
         '
         'txtItemCode
         '
-        Me.txtItemCode.Location = New System.Drawing.Point(615, 10)
+        Me.txtItemCode.Location = New System.Drawing.Point(525, 10)
         Me.txtItemCode.Name = "txtItemCode"
-        Me.txtItemCode.Size = New System.Drawing.Size(150, 24)
+        Me.txtItemCode.Size = New System.Drawing.Size(110, 24)
         '
         'btnSearch
         '
-        Me.btnSearch.Location = New System.Drawing.Point(780, 9)
+        Me.btnSearch.Location = New System.Drawing.Point(645, 9)
         Me.btnSearch.Name = "btnSearch"
-        Me.btnSearch.Size = New System.Drawing.Size(100, 26)
+        Me.btnSearch.Size = New System.Drawing.Size(70, 26)
         Me.btnSearch.Text = "ค้นหา"
         '
         'btnByDocument
         '
-        Me.btnByDocument.Location = New System.Drawing.Point(890, 9)
+        Me.btnByDocument.Location = New System.Drawing.Point(725, 9)
         Me.btnByDocument.Name = "btnByDocument"
-        Me.btnByDocument.Size = New System.Drawing.Size(130, 26)
+        Me.btnByDocument.Size = New System.Drawing.Size(110, 26)
         Me.btnByDocument.Text = "สรุปตามเอกสาร"
         '
         'rgvDetails

@@ -12,6 +12,9 @@ Public Class OnlineUpdateTests
 
     Private ReadOnly m_root As String = Path.Combine(Path.GetTempPath(), "selvono-update-" & Guid.NewGuid.ToString("N"))
     Private ReadOnly m_program As String = Path.Combine(m_root, "program")
+    ' This run's config, put back as it was after each test.
+    Private ReadOnly m_configFile As String = AppDomain.CurrentDomain.SetupInformation.ConfigurationFile
+    Private ReadOnly m_configText As String = File.ReadAllText(m_configFile)
     Private m_server As Process
     Private m_form As Form
 
@@ -25,6 +28,8 @@ Public Class OnlineUpdateTests
         If m_form IsNot Nothing Then m_form.Dispose()
         If m_server IsNot Nothing AndAlso Not m_server.HasExited Then m_server.Kill()
         Directory.Delete(m_root, True)
+        File.WriteAllText(m_configFile, m_configText)
+        ReloadAppSettings()
     End Sub
 
     <Fact>
@@ -38,7 +43,7 @@ Public Class OnlineUpdateTests
         Assert.Equal("1.01", Ctl("lblNewVersion").Text)
         Assert.Equal("tester", Ctl("lblReleaseBy").Text)
         Assert.Equal("แก้ไขรายงาน", Ctl("lblUpdateInfo").Text)
-        Dim result = CObj(m_form).DownloadAndUpdate()
+        Dim result = Download()
         Assert.True(result.value, result.message)
         Assert.Equal("new", File.ReadAllText(Path.Combine(m_program, "SELVONO.txt")))
     End Sub
@@ -66,7 +71,7 @@ Public Class OnlineUpdateTests
         OpenUpdater()
 
         Assert.True(WaitUntil(Function() Ctl("btnUpdate").Enabled), Ctl("txtStatusConnect").Text)
-        Dim result = CObj(m_form).DownloadAndUpdate()
+        Dim result = Download()
         Assert.True(result.value, result.message)
         Assert.Equal("new", File.ReadAllText(Path.Combine(m_program, "SELVONO.txt")))
         Assert.False(File.Exists(Path.Combine(m_root, "outside.txt")))
@@ -75,6 +80,13 @@ Public Class OnlineUpdateTests
     ' <release>/S-STOCK-COMPACT/<version>, as the stand-in reads it.
     Private Function Release(version As String) As String
         Return Directory.CreateDirectory(Path.Combine(m_root, "release", "S-STOCK-COMPACT", version)).FullName
+    End Function
+
+    ' DownloadAndUpdate on a worker thread, as bwDownloadAndInstall's DoWork runs it.
+    Private Function Download() As Object
+        Dim work = Threading.Tasks.Task.Run(Function() CObj(m_form).DownloadAndUpdate())
+        Assert.True(WaitUntil(Function() work.IsCompleted, 60), "the download did not end")
+        Return work.Result
     End Function
 
     Private Function Ctl(name As String) As Control
@@ -102,14 +114,13 @@ Public Class OnlineUpdateTests
         Assert.True(WaitUntil(Function() started, 20), "the update server stand-in did not start")
 
         ' The updater's own config (its client endpoint and binding) in this run's config, the address at the stand-in.
-        Dim file = AppDomain.CurrentDomain.SetupInformation.ConfigurationFile
-        Dim config = XDocument.Load(file)
-        Dim updater = XDocument.Load(Path.Combine(Path.GetDirectoryName(file), "SELVONO.OnlineUpdate.exe.config"))
+        Dim config = XDocument.Load(m_configFile)
+        Dim updater = XDocument.Load(Path.Combine(Path.GetDirectoryName(m_configFile), "SELVONO.OnlineUpdate.exe.config"))
         config.Root.Element("system.serviceModel")?.Remove()
         config.Root.Add(updater.Root.Element("system.serviceModel"))
         config.Root.Element("appSettings").Elements("add").Where(Function(a) a.@key = "OnlineUpdateServiceURL").Remove()
         config.Root.Element("appSettings").Add(<add key="OnlineUpdateServiceURL" value=<%= "http://127.0.0.1:" & port & "/OnlineUpdateService.svc" %>/>)
-        config.Save(file)
+        config.Save(m_configFile)
         ReloadAppSettings()
 
         m_form = Activator.CreateInstance(Type.GetType("SELVONO.OnlineUpdate.FrmDownUpdateFiles, SELVONO.OnlineUpdate", True))
