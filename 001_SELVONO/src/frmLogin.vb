@@ -73,6 +73,7 @@ Public Class frmLogin
             Cursor.Current = Cursors.WaitCursor
 
             If Me.DataValidation = False Then Exit Sub
+            m_context = New DataEntities
 
             Dim pUserCode = txtuser.Text.Trim
             Dim pPassword = txtpassword.Text.Trim

@@ -88,6 +88,7 @@ Public Class frmMasterLocation
             txtLocationName.Text = ""
 
             chkActive.Checked = True
+            chkDefaultLocation.Checked = False
 
             txtReamark.Text = ""
 

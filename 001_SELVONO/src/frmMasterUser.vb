@@ -113,6 +113,7 @@ Public Class frmMasterUser
             End If
 
             lblUserCode.Text = "ชื่อเข้าระบบ(อัพเดต)"
+            txtUserCode.ReadOnly = True
             txtUserCode.Text = obj.UserCode
             txtUserGroup.Tag = obj.UserGroup
             txtUserGroup.Text = obj.tbl_mas_UserGroups.UserGroupName

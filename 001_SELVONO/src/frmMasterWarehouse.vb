@@ -251,6 +251,7 @@ Public Class frmMasterWarehouse
                              Select element).FirstOrDefault
 
                     BindingData(q)
+                    If q.WhouseCode = g_current_warehouse.WhouseCode Then g_current_warehouse = q
                 End If
 
             Else

@@ -61,4 +61,28 @@ Public Class LoginTests
                       "ชื่อไม่ถูกต้อง: ชื่อผู้ใช้งานไม่ถูกต้อง กรุณาตรวจสอบ", "หมดอายุ: ชื่อผู้ใช้งานนี้หมดอายุ ไม่สามารถใช้งานได้ กรุณาตรวจสอบ"}, boxes)
         Assert.False(Application.OpenForms.OfType(Of MDI_WMS).Any)
     End Sub
+
+    <Fact>
+    Public Sub UserDeactivatedAfterALoginIsRefusedAtTheNextLogin()
+        Using db As New DataEntities
+            db.tbl_mas_Users.Add(New tbl_mas_Users With {.UserCode = "clerk", .Password = "pw", .IsActive = True, .UserGroup = "02"})
+            db.SaveChanges()
+        End Using
+        Dim frm = OpenLogin()
+        frm.txtuser.Text = "clerk"
+        frm.txtpassword.Text = "pw"
+        Answering(Sub() frm.btnLogon.PerformClick())
+        Dim main = Application.OpenForms.OfType(Of MDI_WMS).Single
+        Using db As New DataEntities
+            db.tbl_mas_Users.Single(Function(u) u.UserCode = "clerk").IsActive = False
+            db.SaveChanges()
+        End Using
+        main.btnLogout.PerformClick()
+
+        frm.txtuser.Text = "clerk"
+        frm.txtpassword.Text = "pw"
+        Dim boxes = Answering(Sub() frm.btnLogon.PerformClick())
+        Assert.Contains(boxes, Function(b) b.Contains("หมดอายุ"))
+        Assert.False(Application.OpenForms.OfType(Of MDI_WMS).Any)
+    End Sub
 End Class

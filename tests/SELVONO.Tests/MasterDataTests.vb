@@ -179,9 +179,12 @@ Public Class MasterDataTests
         Assert.Equal(1, Searching(Sub() frm.btnUserGroup.PerformClick(), "ทั่วไป"))
         Saving(frm.btnSaveUser)
         Assert.Equal("02", New DataEntities().tbl_mas_Users.Single(Function(u) u.UserCode = "clerk").UserGroup)
+        frm.txtFirstName.Text = "Somying"
+        Assert.DoesNotContain(Saving(frm.btnSaveUser), Function(b) b.StartsWith("Error"))
+        Assert.Equal("Somying", New DataEntities().tbl_mas_Users.Single(Function(u) u.UserCode = "clerk").FirstName)
         frm.btnNewUser.PerformClick()
         Assert.Equal(1, Searching(Sub() frm.btnBrowseProduct.PerformClick(), "ทั่วไป"))
-        Assert.Equal("Somsri", frm.txtFirstName.Text)
+        Assert.Equal("Somying", frm.txtFirstName.Text)
     End Sub
 
     <Fact>
