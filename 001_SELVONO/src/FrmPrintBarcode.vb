@@ -1,5 +1,4 @@
 Imports System.ComponentModel
-Imports Telerik.WinControls.UI
 
 ''' <summary>
 ''' Collects the items to label, from the scan box (item code or barcode) or the item search, and
@@ -30,7 +29,7 @@ Public Class FrmPrintBarcode
             Dim code = txtScanBarcode.Text.Trim
             If code = "" Then Exit Sub
 
-            Dim item As tbl_mas_items = m_context.tbl_mas_items.Where(Function(elm) (elm.Barcode = code Or elm.ItemCode = code) And elm.IsActive = True).FirstOrDefault
+            Dim item As tbl_mas_items = findActiveItem(m_context, code)
             If item Is Nothing Then
                 MessageBox.Show("ไม่พบข้อมูลสินค้า " & code, "ตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
             Else
@@ -52,19 +51,8 @@ Public Class FrmPrintBarcode
     Private Sub btnAddItem_Click(sender As Object, e As EventArgs) Handles btnAddItem.Click
         Try
             Cursor.Current = Cursors.WaitCursor
-            Dim d As New frmSearchData
-            Dim fields = New List(Of FieldInfoSearch)
-            fields.Add(New FieldInfoSearch(New GridViewTextBoxColumn() With {.Name = "ItemCode", .FieldName = "ItemCode", .HeaderText = "รหัสสินค้า", .Width = 150, .IsVisible = True}))
-            fields.Add(New FieldInfoSearch(New GridViewTextBoxColumn() With {.Name = "Barcode", .FieldName = "Barcode", .HeaderText = "บาร์โค้ด", .Width = 150, .IsVisible = True}))
-            fields.Add(New FieldInfoSearch(New GridViewTextBoxColumn() With {.Name = "ItemDescription1", .FieldName = "ItemDescription1", .HeaderText = "รายละเอียดสินค้า", .Width = 250, .IsVisible = True}))
-
-            d.SelectColumn = fields
-            d.ObjectDataSource = m_context.tbl_mas_items.Where(Function(elm) elm.IsActive = True).ToList()
-            d.FormCaption = "ค้นหาสินค้า"
-            d.StartPosition = FormStartPosition.CenterScreen
-            If d.ShowDialog = Windows.Forms.DialogResult.OK AndAlso d.ObjectSelected IsNot Nothing Then
-                addItem(DirectCast(d.ObjectSelected, tbl_mas_items))
-            End If
+            Dim item = searchItem(m_context)
+            If item IsNot Nothing Then addItem(item)
             txtScanBarcode.Focus()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)

@@ -92,12 +92,7 @@ Partial Public Class frmIssue
                 Me.Close()
                 Return
             End If
-            ' The warehouse's default location comes first, else its first active one.
-            Dim defaultLocation As tbl_mas_Locations = (From elm In m_context.tbl_mas_Locations
-                                                        Where elm.WhouseCode = g_current_warehouse.WhouseCode And elm.IsActive = True
-                                                        Order By elm.IsDefaultLocation Descending
-                                                        Select elm).FirstOrDefault
-            setDefaultLocation(defaultLocation)
+            setDefaultLocation(getDefaultLocation(m_context))
             initialControl()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
@@ -144,19 +139,8 @@ Partial Public Class frmIssue
 
     Private Sub btnBrowseLocation_Click(sender As Object, e As EventArgs) Handles btnBrowseLocation.Click
         Try
-            Dim frm As New frmSearchData
-            Dim lst As New List(Of FieldInfoSearch)
-            lst.Add(New FieldInfoSearch(New Telerik.WinControls.UI.GridViewTextBoxColumn With {.Name = "LocationCode", .FieldName = "LocationCode", .HeaderText = "รหัสที่จัดเก็บ", .TextAlignment = ContentAlignment.MiddleLeft, .Width = 120, .IsVisible = True}))
-            lst.Add(New FieldInfoSearch(New Telerik.WinControls.UI.GridViewTextBoxColumn With {.Name = "LocationName", .FieldName = "LocationName", .HeaderText = "ชื่อที่จัดเก็บ", .TextAlignment = ContentAlignment.MiddleLeft, .Width = 200, .IsVisible = True}))
-            frm.SelectColumn = lst
-            frm.ObjectDataSource = (From elm In m_context.tbl_mas_Locations
-                                    Where elm.WhouseCode = g_current_warehouse.WhouseCode And elm.IsActive = True
-                                    Select elm).ToList
-            frm.FormCaption = "ค้นหาที่จัดเก็บ"
-            frm.StartPosition = FormStartPosition.CenterScreen
-            If frm.ShowDialog = Windows.Forms.DialogResult.OK AndAlso frm.ObjectSelected IsNot Nothing Then
-                setDefaultLocation(CType(frm.ObjectSelected, tbl_mas_Locations))
-            End If
+            Dim location = searchLocation(m_context)
+            If location IsNot Nothing Then setDefaultLocation(location)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
@@ -166,9 +150,7 @@ Partial Public Class frmIssue
         Try
             If e.KeyCode <> Keys.Enter OrElse txtScanBarcode.Text.Trim = "" Then Exit Sub
             Dim code As String = txtScanBarcode.Text.Trim
-            Dim item As tbl_mas_items = (From elm In m_context.tbl_mas_items
-                                         Where (elm.Barcode = code Or elm.ItemCode = code) And elm.IsActive = True
-                                         Select elm).FirstOrDefault
+            Dim item As tbl_mas_items = findActiveItem(m_context, code)
             If item Is Nothing Then
                 lblReaderStatus.Text = "Not found: " & code
                 lblMessageStatus.Text = "ไม่พบสินค้านี้ในระบบ"
@@ -186,19 +168,8 @@ Partial Public Class frmIssue
 
     Private Sub btnAddItem_Click(sender As Object, e As EventArgs) Handles btnAddItem.Click
         Try
-            Dim frm As New frmSearchData
-            Dim lst As New List(Of FieldInfoSearch)
-            lst.Add(New FieldInfoSearch(New Telerik.WinControls.UI.GridViewTextBoxColumn With {.Name = "ItemCode", .FieldName = "ItemCode", .HeaderText = "รหัสสินค้า", .TextAlignment = ContentAlignment.MiddleLeft, .Width = 120, .IsVisible = True}))
-            lst.Add(New FieldInfoSearch(New Telerik.WinControls.UI.GridViewTextBoxColumn With {.Name = "Barcode", .FieldName = "Barcode", .HeaderText = "บาร์โค้ด", .TextAlignment = ContentAlignment.MiddleLeft, .Width = 120, .IsVisible = True}))
-            lst.Add(New FieldInfoSearch(New Telerik.WinControls.UI.GridViewTextBoxColumn With {.Name = "ItemDescription1", .FieldName = "ItemDescription1", .HeaderText = "รายละเอียดสินค้า", .TextAlignment = ContentAlignment.MiddleLeft, .Width = 250, .IsVisible = True}))
-            lst.Add(New FieldInfoSearch(New Telerik.WinControls.UI.GridViewTextBoxColumn With {.Name = "PriceUnit", .FieldName = "PriceUnit", .HeaderText = "ราคาสินค้า", .TextAlignment = ContentAlignment.MiddleRight, .Width = 100, .IsVisible = True}))
-            frm.SelectColumn = lst
-            frm.ObjectDataSource = (From elm In m_context.tbl_mas_items Where elm.IsActive = True Select elm).ToList
-            frm.FormCaption = "ค้นหาสินค้า"
-            frm.StartPosition = FormStartPosition.CenterScreen
-            If frm.ShowDialog = Windows.Forms.DialogResult.OK AndAlso frm.ObjectSelected IsNot Nothing Then
-                addItem(CType(frm.ObjectSelected, tbl_mas_items))
-            End If
+            Dim item = searchItem(m_context, True)
+            If item IsNot Nothing Then addItem(item)
             txtScanBarcode.Focus()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)

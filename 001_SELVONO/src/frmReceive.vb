@@ -1,5 +1,4 @@
 Imports System.ComponentModel
-Imports Telerik.WinControls.UI
 
 ''' <summary>
 ''' Receives items into the current warehouse. Lines come from the scan box or the item search,
@@ -19,7 +18,7 @@ Public Class frmReceive
                 Return
             End If
             rgvDetails.DataSource = m_lines
-            setDefaultLocation()
+            setDefaultLocation(getDefaultLocation(m_context))
             checkPermission()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
@@ -52,18 +51,9 @@ Public Class frmReceive
         End Try
     End Sub
 
-    ''' <summary>
-    ''' The warehouse's default location, else its first active one.
-    ''' </summary>
-    Private Sub setDefaultLocation()
-        Try
-            Dim loc As tbl_mas_Locations = m_context.tbl_mas_Locations.Where(Function(elm) elm.WhouseCode = g_current_warehouse.WhouseCode And elm.IsActive = True).
-                OrderByDescending(Function(elm) elm.IsDefaultLocation).FirstOrDefault
-            txtDefaultLocation.Tag = loc
-            txtDefaultLocation.Text = If(loc Is Nothing, "", loc.LocationCode & "-" & loc.LocationName)
-        Catch ex As Exception
-            Throw ex
-        End Try
+    Private Sub setDefaultLocation(pLocation As tbl_mas_Locations)
+        txtDefaultLocation.Tag = pLocation
+        txtDefaultLocation.Text = If(pLocation Is Nothing, "", pLocation.LocationCode & "-" & pLocation.LocationName)
     End Sub
 
     Private Sub txtScanBarcode_KeyDown(sender As Object, e As KeyEventArgs) Handles txtScanBarcode.KeyDown
@@ -73,7 +63,7 @@ Public Class frmReceive
             Dim code = txtScanBarcode.Text.Trim
             If code = "" Then Exit Sub
 
-            Dim item As tbl_mas_items = m_context.tbl_mas_items.Where(Function(elm) (elm.Barcode = code Or elm.ItemCode = code) And elm.IsActive = True).FirstOrDefault
+            Dim item As tbl_mas_items = findActiveItem(m_context, code)
             If item Is Nothing Then
                 MessageBox.Show("ไม่พบข้อมูลสินค้า " & code, "ตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
             Else
@@ -108,19 +98,8 @@ Public Class frmReceive
     Private Sub btnAddItem_Click(sender As Object, e As EventArgs) Handles btnAddItem.Click
         Try
             Cursor.Current = Cursors.WaitCursor
-            Dim d As New frmSearchData
-            Dim fields = New List(Of FieldInfoSearch)
-            fields.Add(New FieldInfoSearch(New GridViewTextBoxColumn() With {.Name = "ItemCode", .FieldName = "ItemCode", .HeaderText = "รหัสสินค้า", .Width = 150, .IsVisible = True}))
-            fields.Add(New FieldInfoSearch(New GridViewTextBoxColumn() With {.Name = "Barcode", .FieldName = "Barcode", .HeaderText = "บาร์โค้ด", .Width = 150, .IsVisible = True}))
-            fields.Add(New FieldInfoSearch(New GridViewTextBoxColumn() With {.Name = "ItemDescription1", .FieldName = "ItemDescription1", .HeaderText = "รายละเอียดสินค้า", .Width = 250, .IsVisible = True}))
-
-            d.SelectColumn = fields
-            d.ObjectDataSource = m_context.tbl_mas_items.Where(Function(elm) elm.IsActive = True).ToList()
-            d.FormCaption = "ค้นหาสินค้า"
-            d.StartPosition = FormStartPosition.CenterScreen
-            If d.ShowDialog = Windows.Forms.DialogResult.OK AndAlso d.ObjectSelected IsNot Nothing Then
-                addItem(DirectCast(d.ObjectSelected, tbl_mas_items))
-            End If
+            Dim item = searchItem(m_context)
+            If item IsNot Nothing Then addItem(item)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Finally
@@ -131,20 +110,8 @@ Public Class frmReceive
     Private Sub btnBrowseLocation_Click(sender As Object, e As EventArgs) Handles btnBrowseLocation.Click
         Try
             Cursor.Current = Cursors.WaitCursor
-            Dim d As New frmSearchData
-            Dim fields = New List(Of FieldInfoSearch)
-            fields.Add(New FieldInfoSearch(New GridViewTextBoxColumn() With {.Name = "LocationCode", .FieldName = "LocationCode", .HeaderText = "รหัสที่จัดเก็บ", .Width = 150, .IsVisible = True}))
-            fields.Add(New FieldInfoSearch(New GridViewTextBoxColumn() With {.Name = "LocationName", .FieldName = "LocationName", .HeaderText = "ชื่อที่จัดเก็บ", .Width = 200, .IsVisible = True}))
-
-            d.SelectColumn = fields
-            d.ObjectDataSource = m_context.tbl_mas_Locations.Where(Function(elm) elm.WhouseCode = g_current_warehouse.WhouseCode And elm.IsActive = True).ToList()
-            d.FormCaption = "เลือกที่จัดเก็บ"
-            d.StartPosition = FormStartPosition.CenterScreen
-            If d.ShowDialog = Windows.Forms.DialogResult.OK AndAlso d.ObjectSelected IsNot Nothing Then
-                Dim loc = DirectCast(d.ObjectSelected, tbl_mas_Locations)
-                txtDefaultLocation.Tag = loc
-                txtDefaultLocation.Text = loc.LocationCode & "-" & loc.LocationName
-            End If
+            Dim loc = searchLocation(m_context)
+            If loc IsNot Nothing Then setDefaultLocation(loc)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Finally
