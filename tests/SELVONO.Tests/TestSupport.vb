@@ -29,6 +29,7 @@ Public Module TestSupport
         config.SaveConfigAndReload()
         setDatabasePath()
         setSQLConnection()
+        Global.SELVONO.My.MySettings.Default.LastWarehouseLogin = ""
         Return file
     End Function
 
