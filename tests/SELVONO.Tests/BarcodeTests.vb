@@ -22,12 +22,7 @@ Public Class BarcodeTests
     End Sub
 
     Private Function OpenPrintBarcode() As FrmPrintBarcode
-        Dim login As New frmLogin
-        login.Show()
-        Assert.True(WaitUntil(Function() login.btnLogon.Enabled), "the login never connected")
-        login.txtuser.Text = "admin"
-        login.txtpassword.Text = "admin"
-        Answering(Sub() login.btnLogon.PerformClick())
+        LoginAs("admin", "admin")
         Application.OpenForms.OfType(Of MDI_WMS).Single.RadListControlTask.SelectedIndex = 3
         Dim frm = Application.OpenForms.OfType(Of FrmPrintBarcode).Single
         WaitUntil(Function() False, 1)

@@ -13,12 +13,7 @@ Public Class ImportExcelTests
         ReloadAppSettings()
         setDatabasePath()
         setSQLConnection()
-        Dim login As New frmLogin
-        login.Show()
-        Assert.True(WaitUntil(Function() login.btnLogon.Enabled), "the login never connected")
-        login.txtuser.Text = "admin"
-        login.txtpassword.Text = "admin"
-        Answering(Sub() login.btnLogon.PerformClick())
+        LoginAs("admin", "admin")
         Assert.NotNull(MOD_MDI_ACTIVE)
     End Sub
 

@@ -19,24 +19,13 @@ Public Class InquiryTests
             db.tbl_mas_Locations.Add(New tbl_mas_Locations With {.WhouseCode = "WH01", .LocationCode = "BACK", .LocationName = "หลังร้าน", .IsDefaultLocation = False, .IsActive = True})
             db.SaveChanges()
         End Using
-        Dim login As New frmLogin
-        login.Show()
-        Assert.True(WaitUntil(Function() login.btnLogon.Enabled), "the login never connected")
-        login.txtuser.Text = "admin"
-        login.txtpassword.Text = "admin"
-        Answering(Sub() login.btnLogon.PerformClick())
+        LoginAs("admin", "admin")
         Assert.NotNull(MOD_MDI_ACTIVE)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAllForms()
     End Sub
-
-    Private Function OpenTask(Of T As Form)(index As Integer) As T
-        MOD_MDI_ACTIVE.RadListControlTask.SelectedIndex = index
-        Assert.True(WaitUntil(Function() Application.OpenForms.OfType(Of T).Any), "task " & index & " opened nothing")
-        Return Application.OpenForms.OfType(Of T).First
-    End Function
 
     Private Shared Sub Sale(refer As String, item As String, qty As Decimal, total As Decimal, discountByItem As Decimal, discountByDoc As Decimal, Optional customer As String = Nothing, Optional active As Boolean = True)
         Using db As New DataEntities
@@ -61,23 +50,6 @@ Public Class InquiryTests
         Assert.True(WaitUntil(Function() dgv.RowCount = grid.RowCount + filterRow, 5))
         GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).
             Invoke(dgv, {New DataGridViewCellEventArgs(dgv.Columns(column).Index, row + filterRow)})
-    End Sub
-
-    ''' <summary>Runs the action while a timer hands the first dialog of type T shown to handle.</summary>
-    Private Shared Sub OnDialog(Of T As Form)(action As Action, handle As Action(Of T))
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   Dim f = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
-                                   If f Is Nothing Then Return
-                                   timer.Stop()
-                                   handle(f)
-                               End Sub
-        timer.Start()
-        Try
-            action()
-        Finally
-            timer.Dispose()
-        End Try
     End Sub
 
     Private Shared Function Cancel(frm As frmIssueInquiry, row As Integer, reason As String) As List(Of String)

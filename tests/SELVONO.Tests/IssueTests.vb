@@ -42,12 +42,7 @@ Public Class IssueTests
 
     Private Function OpenIssue() As frmIssue
         If Not Application.OpenForms.OfType(Of MDI_WMS).Any Then
-            Dim login As New frmLogin
-            login.Show()
-            Assert.True(WaitUntil(Function() login.btnLogon.Enabled), "the login never connected")
-            login.txtuser.Text = "admin"
-            login.txtpassword.Text = "admin"
-            Answering(Sub() login.btnLogon.PerformClick())
+            LoginAs("admin", "admin")
         End If
         Dim boxes = Answering(Sub() Application.OpenForms.OfType(Of MDI_WMS).Single.RadListControlTask.SelectedIndex = 7)
         Dim frm = Application.OpenForms.OfType(Of frmIssue).SingleOrDefault
@@ -82,23 +77,6 @@ Public Class IssueTests
     Private Shared Function Line(frm As frmIssue, itemCode As String) As Telerik.WinControls.UI.GridViewRowInfo
         Return frm.rgvDetails.Rows.Single(Function(r) CStr(r.Cells("ItemCode").Value) = itemCode)
     End Function
-
-    ''' <summary>Runs the action while a timer hands the first dialog of type T shown to handle.</summary>
-    Private Shared Sub OnDialog(Of T As Form)(action As Action, handle As Action(Of T))
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   Dim f = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
-                                   If f Is Nothing Then Return
-                                   timer.Stop()
-                                   handle(f)
-                               End Sub
-        timer.Start()
-        Try
-            action()
-        Finally
-            timer.Dispose()
-        End Try
-    End Sub
 
     Private Shared Sub EnterDiscount(action As Action, value As String)
         OnDialog(Of FrmInputDiscount)(action, Sub(d)

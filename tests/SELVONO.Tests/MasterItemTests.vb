@@ -25,12 +25,7 @@ Public Class MasterItemTests
     End Sub
 
     Private Sub SignIn(user As String)
-        Dim login As New frmLogin
-        login.Show()
-        Assert.True(WaitUntil(Function() login.btnLogon.Enabled), "the login never connected")
-        login.txtuser.Text = user
-        login.txtpassword.Text = user
-        Answering(Sub() login.btnLogon.PerformClick())
+        LoginAs(user, user)
         Assert.True(Application.OpenForms.OfType(Of MDI_WMS).Any, "no main window for " & user)
         m_signedIn = True
     End Sub

@@ -20,24 +20,13 @@ Public Class ReceiveAdjustTests
             db.tbl_mas_Locations.Add(New tbl_mas_Locations With {.WhouseCode = "WH01", .LocationCode = "B", .LocationName = "ชั้น B", .IsDefaultLocation = False, .IsActive = True})
             db.SaveChanges()
         End Using
-        Dim login As New frmLogin
-        login.Show()
-        Assert.True(WaitUntil(Function() login.btnLogon.Enabled), "the login never connected")
-        login.txtuser.Text = "admin"
-        login.txtpassword.Text = "admin"
-        Answering(Sub() login.btnLogon.PerformClick())
+        LoginAs("admin", "admin")
         Assert.NotNull(MOD_MDI_ACTIVE)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAllForms()
     End Sub
-
-    Private Function OpenTask(Of T As Form)(index As Integer) As T
-        MOD_MDI_ACTIVE.RadListControlTask.SelectedIndex = index
-        Assert.True(WaitUntil(Function() Application.OpenForms.OfType(Of T).Any), "task " & index & " opened nothing")
-        Return Application.OpenForms.OfType(Of T).First
-    End Function
 
     ''' <summary>Types the code into the scan box and presses Enter, as a barcode reader does.</summary>
     Private Function Scan(frm As Form, code As String) As List(Of String)

@@ -77,6 +77,40 @@ Public Module TestSupport
         Return seen
     End Function
 
+    ''' <summary>Logs in through frmLogin as a user does; returns the boxes shown.</summary>
+    Public Function LoginAs(user As String, password As String) As List(Of String)
+        Dim login As New frmLogin
+        login.Show()
+        Assert.True(WaitUntil(Function() login.btnLogon.Enabled), "the login never connected")
+        login.txtuser.Text = user
+        login.txtpassword.Text = password
+        Return Answering(Sub() login.btnLogon.PerformClick())
+    End Function
+
+    ''' <summary>Picks entry index of the main window's task list and returns the form it opened.</summary>
+    Public Function OpenTask(Of T As Form)(index As Integer) As T
+        MOD_MDI_ACTIVE.RadListControlTask.SelectedIndex = index
+        Assert.True(WaitUntil(Function() Application.OpenForms.OfType(Of T).Any), "task " & index & " opened nothing")
+        Return Application.OpenForms.OfType(Of T).First
+    End Function
+
+    ''' <summary>Runs the action while a timer hands the first dialog of type T shown to handle.</summary>
+    Public Sub OnDialog(Of T As Form)(action As Action, handle As Action(Of T))
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim f = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
+                                   If f Is Nothing Then Return
+                                   timer.Stop()
+                                   handle(f)
+                               End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Dispose()
+        End Try
+    End Sub
+
     Private Function MessageOf(box As Form) As String
         Dim field = box.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         If field IsNot Nothing Then Return CStr(field.GetValue(box))
