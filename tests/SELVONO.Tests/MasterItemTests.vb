@@ -41,27 +41,13 @@ Public Class MasterItemTests
         frm.GetType.GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {Nothing, EventArgs.Empty})
     End Sub
 
-    ''' <summary>While the program waits in a dialog, runs act once on the first visible form of type T.</summary>
-    Private Shared Function WhenShown(Of T As Form)(act As Action(Of T)) As IDisposable
-        Dim timer As New Timer With {.Interval = 100}
-        AddHandler timer.Tick, Sub()
-                                   Dim f = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
-                                   If f Is Nothing Then Return
-                                   timer.Stop()
-                                   act(f)
-                               End Sub
-        timer.Start()
-        Return timer
-    End Function
-
     ''' <summary>Picks the row holding text in the browse dialog that handler opens.</summary>
     Private Shared Sub Browse(frm As Form, handler As String, text As String)
-        Using WhenShown(Of frmSearchData)(Sub(s)
-                                              s.txtSearch.Text = text
-                                              s.btnSelect.PerformClick()
-                                          End Sub)
-            Invoke(frm, handler)
-        End Using
+        OnDialog(Of frmSearchData)(Sub() Invoke(frm, handler),
+            Sub(s)
+                s.txtSearch.Text = text
+                s.btnSelect.PerformClick()
+            End Sub)
     End Sub
 
     Private Shared Function Save(frm As Form, Optional answer As String = "Yes") As String
@@ -172,13 +158,12 @@ Public Class MasterItemTests
         End Using
         Dim shown As Boolean
         Dim result As DialogResult
-        Using WhenShown(Of frmMasterItem)(Sub(f)
-                                              shown = Not f.btnBrowseProductCode.Visible And Not f.panelQuantity.Enabled And f.txtItemGroup.Text = "A-เครื่องดื่ม"
-                                              f.spMinStock.Value = 10
-                                              f.btnSaveOrder.PerformClick()
-                                          End Sub)
-            Answering(Sub() result = frm.ShowDialog(), "Yes")
-        End Using
+        OnDialog(Of frmMasterItem)(Sub() Answering(Sub() result = frm.ShowDialog(), "Yes"),
+            Sub(f)
+                shown = Not f.btnBrowseProductCode.Visible And Not f.panelQuantity.Enabled And f.txtItemGroup.Text = "A-เครื่องดื่ม"
+                f.spMinStock.Value = 10
+                f.btnSaveOrder.PerformClick()
+            End Sub)
 
         Assert.True(shown)
         Assert.Equal(DialogResult.OK, result)
@@ -192,14 +177,13 @@ Public Class MasterItemTests
     Public Sub ColourAddedFromTheItemScreenIsSaved()
         Dim item = OpenMaster(Of frmMasterItem)(3)
         Dim boxes As New List(Of String)
-        Using WhenShown(Of frmMasterColor)(Sub(f)
-                                               boxes.Add(Save(f))
-                                               f.txtColorCode.Text = "R"
-                                               f.txtColorName.Text = "แดง"
-                                               boxes.Add(Save(f))
-                                           End Sub)
-            Invoke(item, "btnAddNewColor_Click")
-        End Using
+        OnDialog(Of frmMasterColor)(Sub() Invoke(item, "btnAddNewColor_Click"),
+            Sub(f)
+                boxes.Add(Save(f))
+                f.txtColorCode.Text = "R"
+                f.txtColorName.Text = "แดง"
+                boxes.Add(Save(f))
+            End Sub)
 
         Assert.Equal("ตรวจสอบ: ไม่พบข้อมูล Code", boxes(0))
         Assert.Contains("สี: R", boxes(1))
@@ -254,21 +238,19 @@ Public Class MasterItemTests
         End Using
 
         Dim sticker As String = Nothing
-        Using WhenShown(Of frmPreviewPrintCustomer)(Sub(f)
-                                                        sticker = f.objCustomers.Single.CustomerCode & " " & f.CrystalReportViewer1.ReportSource.GetType.Name
-                                                        f.Close()
-                                                    End Sub)
-            Assert.Empty(Answering(Sub() frm.btnPrintSticker.PerformClick()))
-        End Using
+        OnDialog(Of frmPreviewPrintCustomer)(Sub() Assert.Empty(Answering(Sub() frm.btnPrintSticker.PerformClick())),
+            Sub(f)
+                sticker = f.objCustomers.Single.CustomerCode & " " & f.CrystalReportViewer1.ReportSource.GetType.Name
+                f.Close()
+            End Sub)
         Assert.Equal("C01 rptCustomerAddress", sticker)
 
         Dim sheet As String = Nothing
-        Using WhenShown(Of frmShowReport)(Sub(f)
-                                              sheet = f.ReportInvoice.GetType.Name
-                                              f.Close()
-                                          End Sub)
-            Assert.Empty(Answering(Sub() frm.btnPrintA5.PerformClick()))
-        End Using
+        OnDialog(Of frmShowReport)(Sub() Assert.Empty(Answering(Sub() frm.btnPrintA5.PerformClick())),
+            Sub(f)
+                sheet = f.ReportInvoice.GetType.Name
+                f.Close()
+            End Sub)
         Assert.Equal("rptCustomerAddressA5", sheet)
     End Sub
 
