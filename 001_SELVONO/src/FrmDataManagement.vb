@@ -111,6 +111,7 @@ Public Class FrmDataManagement
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Finally
             System.Windows.Forms.Cursor.Current = Cursors.Default
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
 

@@ -84,7 +84,7 @@ Public Class FrmDatabaseSetup
 
     Private Sub SaveConfig()
         Try
-            _objConfig.database_path = txtNewPath.Text
+            _objConfig.database_path = txtNewPath.Text.Trim
             _objConfig.SaveConfigAndReload()
         Catch ex As Exception
             Throw ex

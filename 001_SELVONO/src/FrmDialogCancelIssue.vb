@@ -74,10 +74,13 @@ Public Class FrmDialogCancelIssue
             End If
             Dim askResult As DialogResult = MessageBox.Show("การยกเลิก ระบบจะคืนยอดเข้าสู่ระบบอัตโนมัติ." & Chr(13) & Chr(10) & "คุณต้องการยืนยันการยกเลิก ใช่หรือไม่?", "ยืนยัน", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
             If askResult = System.Windows.Forms.DialogResult.No Then Exit Sub
-            ' Read before updateIssue sets IsActive to False, so stock is returned only when the
-            ' issue was still active, and cancelling it again returns nothing. IsActive must hold
-            ' a value, since .Value on Nothing throws.
-            Dim oldStatus As Boolean = _CancelObject.IsActive.Value
+            ' Read from the database before updateIssue sets IsActive to False, so stock is returned
+            ' only when the stored issue was still active, and cancelling it again (here or by
+            ' another user) returns nothing.
+            Dim oldStatus As Boolean
+            Using dbContext As New DataEntities
+                oldStatus = (From elm In dbContext.tbl_trx_Issue Where elm.IssueRunning = _CancelObject.IssueRunning Select elm.IsActive).FirstOrDefault.GetValueOrDefault(False)
+            End Using
             ' This saves in its own context before any stock change. If updateInventory then
             ' fails, the issue stays cancelled and a retry will skip the stock return.
             updateIssue()
@@ -95,8 +98,7 @@ Public Class FrmDialogCancelIssue
     Private Sub updateIssue()
         Try
             Using dbContext As New DataEntities
-                ' When no row matches, nothing is written here, yet btnConfirm still goes on to
-                ' return stock.
+                ' When no row matches, nothing is written here, and btnConfirm returns no stock.
                 Dim issueEntiry = (From elm In dbContext.tbl_trx_Issue Where elm.IssueRunning = _CancelObject.IssueRunning Select elm).FirstOrDefault
                 If issueEntiry IsNot Nothing Then
                     issueEntiry.CancelReason = txtReason.Text.Trim

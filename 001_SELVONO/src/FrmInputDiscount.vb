@@ -61,9 +61,8 @@ Partial Public Class FrmInputDiscount
 
             End If
 
-            ' Commas are stripped because Val stops at the first character it can't parse, so
-            ' "1,250.50" would give 1 instead of 1250.5.
-            _return_discount_value = CDec(Val(txtBaht.Text.Replace(",", "")))
+            ' CDec reads what IsNumeric accepted above, e.g. "1,250.50" gives 1250.5.
+            _return_discount_value = CDec(txtBaht.Text)
             ' The value is stored before DialogResult is set, so the caller can read it once the
             ' dialog closes.
             Me.DialogResult = Windows.Forms.DialogResult.OK

@@ -175,6 +175,7 @@ Partial Public Class MDI_WMS
                         End With
 
                         startTeamView = Process.Start(_startinfo_teamviewer)
+                        If startTeamView IsNot Nothing Then startTeamView.Dispose()
                     Catch ex As Exception
                         MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Stop, MessageBoxDefaultButton.Button1)
                         Exit Sub
@@ -232,6 +233,8 @@ Partial Public Class MDI_WMS
                     If Not Me.GetCurrentForm(_frmMasterCompany) Then
                         _frmMasterCompany.MdiParent = Me
                         _frmMasterCompany.Show()
+                    Else
+                        _frmMasterCompany.Dispose()
                     End If
                 Case 1
                     Cursor = Cursors.WaitCursor
@@ -239,6 +242,8 @@ Partial Public Class MDI_WMS
                     If Not Me.GetCurrentForm(_frmMasterWarehouse) Then
                         _frmMasterWarehouse.MdiParent = Me
                         _frmMasterWarehouse.Show()
+                    Else
+                        _frmMasterWarehouse.Dispose()
                     End If
                 Case 2
                     Cursor = Cursors.WaitCursor
@@ -246,6 +251,8 @@ Partial Public Class MDI_WMS
                     If Not Me.GetCurrentForm(_FrmMasterLocation) Then
                         _FrmMasterLocation.MdiParent = Me
                         _FrmMasterLocation.Show()
+                    Else
+                        _FrmMasterLocation.Dispose()
                     End If
                 Case 3
                     Cursor = Cursors.WaitCursor
@@ -271,6 +278,8 @@ Partial Public Class MDI_WMS
                     If Not Me.GetCurrentForm(_frmMasterUnit) Then
                         _frmMasterUnit.MdiParent = Me
                         _frmMasterUnit.Show()
+                    Else
+                        _frmMasterUnit.Dispose()
                     End If
                 Case 6
                     Cursor = Cursors.WaitCursor
@@ -278,6 +287,8 @@ Partial Public Class MDI_WMS
                     If Not Me.GetCurrentForm(_frmSupplier) Then
                         _frmSupplier.MdiParent = Me
                         _frmSupplier.Show()
+                    Else
+                        _frmSupplier.Dispose()
                     End If
                 Case 7
                     Cursor = Cursors.WaitCursor
@@ -285,6 +296,8 @@ Partial Public Class MDI_WMS
                     If Not Me.GetCurrentForm(_frmMasterCustomer) Then
                         _frmMasterCustomer.MdiParent = Me
                         _frmMasterCustomer.Show()
+                    Else
+                        _frmMasterCustomer.Dispose()
                     End If
             End Select
 
@@ -386,6 +399,8 @@ Partial Public Class MDI_WMS
                     If Not GetCurrentForm(_frmStockBalance) Then
                         _frmStockBalance.MdiParent = Me
                         _frmStockBalance.Show()
+                    Else
+                        _frmStockBalance.Dispose()
                     End If
                 Case 2
                     Cursor = Cursors.WaitCursor
@@ -393,6 +408,8 @@ Partial Public Class MDI_WMS
                     If Not GetCurrentForm(_frmStockMovement) Then
                         _frmStockMovement.MdiParent = Me
                         _frmStockMovement.Show()
+                    Else
+                        _frmStockMovement.Dispose()
                     End If
                 Case 3
                     Cursor = Cursors.WaitCursor
@@ -400,6 +417,8 @@ Partial Public Class MDI_WMS
                     If Not GetCurrentForm(_frmPrintBarcode) Then
                         _frmPrintBarcode.MdiParent = Me
                         _frmPrintBarcode.Show()
+                    Else
+                        _frmPrintBarcode.Dispose()
                     End If
                 Case 4
                     Cursor = Cursors.WaitCursor
@@ -407,6 +426,8 @@ Partial Public Class MDI_WMS
                     If Not GetCurrentForm(_frmImportExcelData) Then
                         _frmImportExcelData.MdiParent = Me
                         _frmImportExcelData.Show()
+                    Else
+                        _frmImportExcelData.Dispose()
                     End If
                 Case 5
                     Cursor = Cursors.WaitCursor
@@ -414,6 +435,8 @@ Partial Public Class MDI_WMS
                     If Not GetCurrentForm(_frmReceive) Then
                         _frmReceive.MdiParent = Me
                         _frmReceive.Show()
+                    Else
+                        _frmReceive.Dispose()
                     End If
                 Case 6
                     Cursor = Cursors.WaitCursor
@@ -421,6 +444,8 @@ Partial Public Class MDI_WMS
                     If Not GetCurrentForm(_frmReceiveInquiry) Then
                         _frmReceiveInquiry.MdiParent = Me
                         _frmReceiveInquiry.Show()
+                    Else
+                        _frmReceiveInquiry.Dispose()
                     End If
                 Case 7
                     Cursor = Cursors.WaitCursor
@@ -428,6 +453,8 @@ Partial Public Class MDI_WMS
                     If Not GetCurrentForm(_frmIssue) Then
                         _frmIssue.MdiParent = Me
                         _frmIssue.Show()
+                    Else
+                        _frmIssue.Dispose()
                     End If
                 Case 8
                     Cursor = Cursors.WaitCursor
@@ -435,6 +462,8 @@ Partial Public Class MDI_WMS
                     If Not GetCurrentForm(_frmIssueInquiry) Then
                         _frmIssueInquiry.MdiParent = Me
                         _frmIssueInquiry.Show()
+                    Else
+                        _frmIssueInquiry.Dispose()
                     End If
                 Case 9
                     Cursor = Cursors.WaitCursor
@@ -442,6 +471,8 @@ Partial Public Class MDI_WMS
                     If Not GetCurrentForm(_frmAdjustment) Then
                         _frmAdjustment.MdiParent = Me
                         _frmAdjustment.Show()
+                    Else
+                        _frmAdjustment.Dispose()
                     End If
                 Case 10
                     Cursor = Cursors.WaitCursor
@@ -449,6 +480,8 @@ Partial Public Class MDI_WMS
                     If Not GetCurrentForm(_frmAdjustmentInquiry) Then
                         _frmAdjustmentInquiry.MdiParent = Me
                         _frmAdjustmentInquiry.Show()
+                    Else
+                        _frmAdjustmentInquiry.Dispose()
                     End If
 
             End Select

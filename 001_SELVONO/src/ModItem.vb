@@ -49,6 +49,7 @@ Module ModItem
             vItemPrice.PriceType = g_priceType_Free
             vItemPrice.PriceValue = 0
             vReuturn.Add(vItemPrice)
+            _DataEntities.Dispose()
             Return vReuturn
         Catch ex As Exception
             Throw ex

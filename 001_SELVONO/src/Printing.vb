@@ -130,6 +130,7 @@ Public Class Printing
                     .WindowState = FormWindowState.Normal
                     .ShowDialog()
                 End With
+                objView.Dispose()
             Else
                 lisReportDocument.SetDataSource(lisSummaryIssue)
                 ' lisReportDocument is declared As Object, so SetDataSource and
@@ -154,6 +155,7 @@ Public Class Printing
                 CType(rptDoc.PrintOutputController, CrystalDecisions.ReportAppServer.Controllers.ISCRPrintOutputController).PrintReport(TObjPrintOptions)
 
             End If
+            lisReportDocument.Dispose()
 
             Return ""
 
@@ -267,6 +269,8 @@ Public Class Printing
                 .WindowState = FormWindowState.Normal
                 .ShowDialog()
             End With
+            objView.Dispose()
+            objPackingList.Dispose()
 
             Return ""
 
@@ -348,6 +352,8 @@ Public Class Printing
                 .WindowState = FormWindowState.Normal
                 .ShowDialog()
             End With
+            objView.Dispose()
+            objPackingList.Dispose()
 
             Return ""
 

@@ -37,6 +37,7 @@ Public Module PushLINENofity
             End Using
             response = request.GetResponse()
             responseFromServer = New StreamReader(response.GetResponseStream()).ReadToEnd()
+            response.Close()
 
             Return True
         Catch ex As Exception

@@ -33,6 +33,7 @@ Public Class RenderBarcode
             Dim bm As Bitmap = qr_write.Write(pValue)
             Dim converter As ImageConverter = New ImageConverter
             Dim ImgData As Object = converter.ConvertTo(bm, GetType(Byte()))
+            bm.Dispose()
             Return DirectCast(ImgData, Byte())
         Catch ex As Exception
             Throw ex
@@ -60,6 +61,7 @@ Public Class RenderBarcode
             Dim bm As Bitmap = qr_write.Write(pValue)
             Dim converter As ImageConverter = New ImageConverter
             Dim ImgData As Object = converter.ConvertTo(bm, GetType(Byte()))
+            bm.Dispose()
             Return DirectCast(ImgData, Byte())
         Catch ex As Exception
             Throw ex

@@ -174,7 +174,7 @@ Public Class frmImportExcelData
 
     ''' <summary>
     ''' One context lives for the whole form, so entities loaded or added during one save stay
-    ''' tracked for the next.
+    ''' tracked for the next; a failed save replaces it.
     ''' </summary>
     Private m_context As DataEntities = New DataEntities
     Private m_currentDate As DateTime
@@ -236,9 +236,9 @@ Public Class frmImportExcelData
                                                Group By UnitCode = elm.UnitCode Into Group
                                                Select UnitCode).ToList()
             For Each uc As String In unitList
-                ' Unit codes are trimmed on the stored side only. A unit that exists is only
+                ' Unit codes are trimmed on both sides. A unit that exists is only
                 ' reactivated and stamped, and its description is left unchanged.
-                Dim unit As tbl_mas_Units = m_context.tbl_mas_Units.Where(Function(element) element.UnitCode.Trim.ToUpper = uc.ToUpper).Select(Function(element) element).FirstOrDefault
+                Dim unit As tbl_mas_Units = m_context.tbl_mas_Units.Where(Function(element) element.UnitCode.Trim.ToUpper = uc.Trim.ToUpper).Select(Function(element) element).FirstOrDefault
                 If unit IsNot Nothing Then
                     unit.IsActive = True
                     unit.LastUpdateDate = pCurrentDate
@@ -324,6 +324,8 @@ Public Class frmImportExcelData
             result = True
             Return result
         Catch ex As Exception
+            ' A failed save leaves its entities tracked; a fresh context lets the next save start clean.
+            m_context = New DataEntities
             Throw ex
         End Try
     End Function
@@ -340,7 +342,7 @@ Public Class frmImportExcelData
 
 
             '-----------------------------------------------recive
-            Dim strRef As String = "REC" & pAcutalDate.ToString("yyyyMMddHHssmm")
+            Dim strRef As String = "REC" & pAcutalDate.ToString("yyyyMMddHHmmss")
             Dim newMovementItem As New tbl_trx_Receive
             With newMovementItem
                 .WhouseCode = modUtils.g_current_warehouse.WhouseCode

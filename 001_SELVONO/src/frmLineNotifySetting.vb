@@ -82,7 +82,8 @@ Partial Public Class frmLineNotifySetting
 
         Try
             ' A fresh context on every bind makes Refresh read current database values instead of
-            ' entities cached by the old context.
+            ' entities cached by the old context, which is disposed first.
+            If m_context IsNot Nothing Then m_context.Dispose()
             m_context = New DataEntities
 
             ' The first company row is the one whose token is shown and saved.
@@ -160,7 +161,7 @@ Partial Public Class frmLineNotifySetting
     ''' </summary>
     Private Function ValidateDataSave() As Boolean
         Try
-            If Me.txtLINEToken.Text = "" Then
+            If Me.txtLINEToken.Text.Trim = "" Then
                 MessageBox.Show("ไม่พบข้อมูล Line Token", "ตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                 Return True
             End If

@@ -241,7 +241,7 @@ Public Class frmLogin
             AddHandler bw.ProgressChanged, AddressOf bw_ProgressChanged
             AddHandler bw.RunWorkerCompleted, AddressOf bw_RunWorkerCompleted
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
 
     End Sub

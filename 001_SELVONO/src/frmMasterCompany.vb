@@ -316,9 +316,9 @@ Public Class frmMasterCompany
             ' alone.
             If pbPictureThumbnail.Tag IsNot Nothing Then
                 Dim currentImage = byteArrayToImage(pbPictureThumbnail.Tag)
-                ' Rotate90FlipNone turns the image a quarter turn clockwise; the bytes are
+                ' Rotate270FlipNone turns the image a quarter turn to the left; the bytes are
                 ' re-encoded so the rotation is what gets saved.
-                currentImage.RotateFlip(RotateFlipType.Rotate90FlipNone)
+                currentImage.RotateFlip(RotateFlipType.Rotate270FlipNone)
 
                 pbPictureThumbnail.Tag = imageToByteArray(currentImage)
                 pbPictureThumbnail.Image = currentImage

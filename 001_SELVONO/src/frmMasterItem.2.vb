@@ -150,14 +150,16 @@ Partial Public Class frmMasterItem
                 End With
 
                 m_context.tbl_mas_items.Add(ds)
-                ' The item row is saved before the opening stock, so it stays saved even if the
-                ' receipt step throws. The method then still reports failure.
+                ' The item row and its opening stock are committed together, so a failed receipt
+                ' step leaves no item behind and the method reports failure.
+                Dim tx = m_context.Database.BeginTransaction()
                 m_context.SaveChanges()
 
                 If txtDefaultQty.Value > 0 Then
 
                     InsertInventoty_AndTransactionHistory(m_context, ds.ItemCode, DirectCast(txtDefaultLocation.Tag, tbl_mas_Locations).LocationCode, txtDefaultQty.Value, tnow)
                 End If
+                tx.Commit()
 
             Else
                 With ds
@@ -196,14 +198,17 @@ Partial Public Class frmMasterItem
             rs.Object1Return = ds
             Return rs
         Catch ex As Exception
+            ' Disposing the context rolls back an open transaction; a fresh one lets the next save
+            ' start clean.
+            m_context.Dispose()
+            m_context = New DataEntities
             rs.value = False
             rs.message = ex.Message
             Return rs
         End Try
     End Function
     ''' <summary>
-    ''' Each step calls SaveChanges on its own, so an exception partway leaves the rows already
-    ''' saved in place.
+    ''' Each step calls SaveChanges on its own, inside the caller's transaction.
     ''' </summary>
     Private Sub InsertInventoty_AndTransactionHistory(pContext As DataEntities, pItemCode As String, pLocationCode As String, pReceivedQty As Decimal, pAcutalDate As Date)
         Dim itemCode = pItemCode
@@ -213,7 +218,7 @@ Partial Public Class frmMasterItem
             ' This is read before the receipt and the inventory change, so the history row records
             ' the on-hand quantity from before this receipt.
             Dim lastOnhand = getLastStockOnhand(m_context, g_current_warehouse.WhouseCode, itemCode)
-            Dim referNumber = "REC" & pAcutalDate.ToString("yyyyMMddHHssmm")
+            Dim referNumber = "REC" & pAcutalDate.ToString("yyyyMMddHHmmss")
 
             Dim rec As New tbl_trx_Receive
             With rec

@@ -260,7 +260,7 @@ Partial Public Class frmMasterItem
                 txtItemCode.Focus()
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
 
     End Sub

@@ -92,12 +92,14 @@ Partial Public Class frmMasterItem
             Cursor.Current = Cursors.WaitCursor
             If pbPictureThumbnail.Tag IsNot Nothing Then
                 Dim img As Image = byteArrayToImage(DirectCast(pbPictureThumbnail.Tag, Byte()))
-                img.RotateFlip(RotateFlipType.Rotate90FlipNone)
+                img.RotateFlip(RotateFlipType.Rotate270FlipNone)
                 ' The Tag holds the picture as bytes, so it is re-encoded after rotating to keep
                 ' the stored bytes matching the displayed image. Each click turns the image 90
-                ' degrees, and four clicks restore the original orientation.
+                ' degrees to the left, and four clicks restore the original orientation.
                 pbPictureThumbnail.Tag = imageToByteArray(img)
+                Dim oldImage As Image = pbPictureThumbnail.Image
                 pbPictureThumbnail.Image = img
+                If oldImage IsNot Nothing Then oldImage.Dispose()
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)

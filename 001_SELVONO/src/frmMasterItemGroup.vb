@@ -293,9 +293,9 @@ Public Class frmMasterItemGroup
 
             Dim dtDataSaved As tbl_mas_ItemGroup
             Dim dtDateNow = Now
-            Dim cResRemark As String = txtCode.Text
+            Dim cResRemark As String = txtCode.Text.Trim
 
-            ' This lookup uses the code text as typed, without trimming.
+            ' This lookup uses the trimmed code text, as the duplicate check does.
             dtDataSaved = m_context.tbl_mas_ItemGroup.Where(Function(element) element.ItemGroupCode = cResRemark).Select(Function(element) element).FirstOrDefault
             If dtDataSaved Is Nothing Then
                 dtDataSaved = New tbl_mas_ItemGroup
@@ -328,6 +328,8 @@ Public Class frmMasterItemGroup
             rs.Refer1Return = dtDataSaved.ItemGroupCode
             Return rs
         Catch ex As Exception
+            ' A failed save leaves its entities tracked; a fresh context lets the next save start clean.
+            m_context = New DataEntities
             rs.value = False
             rs.message = ex.Message
             Return rs

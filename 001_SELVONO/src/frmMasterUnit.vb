@@ -284,7 +284,7 @@ Public Class frmMasterUnit
 
             Dim objeUnit As tbl_mas_Units
             Dim CurrentDate As Date = Now
-            Dim vn As String = Me.txtUnitCode.Text
+            Dim vn As String = Me.txtUnitCode.Text.Trim
             objeUnit = m_context.tbl_mas_Units.Where(Function(element) element.UnitCode = vn).Select(Function(element) element).FirstOrDefault
             If objeUnit Is Nothing Then
                 objeUnit = New tbl_mas_Units
@@ -322,6 +322,8 @@ Public Class frmMasterUnit
             vm.Refer1Return = objeUnit.UnitCode
             Return vm
         Catch ex As Exception
+            ' A failed save leaves its entities tracked; a fresh context lets the next save start clean.
+            m_context = New DataEntities
             vm.value = False
             vm.message = ex.Message
             Return vm

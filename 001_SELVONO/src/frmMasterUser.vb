@@ -164,6 +164,11 @@ Public Class frmMasterUser
             BindingData(txtUserCode.Text)
             MessageBox.Show("บันทึกข้อมูลเรียบร้อย", "Complete", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
         Catch ex As Exception
+            ' A failed insert stays tracked as Added; detaching it lets the next save start clean
+            ' while the user groups already loaded stay in the context.
+            For Each entry In m_context.ChangeTracker.Entries.Where(Function(x) x.State = EntityState.Added).ToList
+                entry.State = EntityState.Detached
+            Next
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Finally
             Cursor = Cursors.Default

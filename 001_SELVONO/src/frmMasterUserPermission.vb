@@ -245,11 +245,19 @@ Public Class frmMasterUserPermission
                 Return
             End If
 
+            ' A typed code must belong to a user.
+            Dim userCode As String = txtUserCode.Text.Trim
+            If Not m_context.tbl_mas_Users.Any(Function(u) u.UserCode = userCode) Then
+                MessageBox.Show("ไม่พบข้อมูล", "ตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
+                Return
+            End If
+
             ''clear previous data.
             Dim permission = (From elemnent In m_context.tbl_mas_PermissionUser Where elemnent.UserCode = txtUserCode.Text.Trim).ToList
 
-            ' Each delete is committed on its own, before any insert. If the final save fails, the
-            ' user is left with no stored rights at all.
+            ' The deletes and the inserts are committed together, so a failed save leaves the
+            ' stored rights as they were.
+            Dim tx = m_context.Database.BeginTransaction()
             If permission.Count > 0 Then
 
                 For Each p In permission
@@ -282,6 +290,7 @@ Public Class frmMasterUserPermission
             Next
 
             m_context.SaveChanges()
+            tx.Commit()
 
             MessageBox.Show("User rule has been updated.", "Successfully",
                                      MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
@@ -290,6 +299,10 @@ Public Class frmMasterUserPermission
             BindingData(txtUserCode.Text.Trim)
 
         Catch ex As Exception
+            ' Disposing the context rolls back the open transaction; a fresh one lets the next
+            ' save start clean.
+            m_context.Dispose()
+            m_context = New DataEntities
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Finally
             Cursor.Current = Cursors.Default

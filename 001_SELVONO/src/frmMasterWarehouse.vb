@@ -307,13 +307,12 @@ Public Class frmMasterWarehouse
                 Dim c As String = txtWarehouseCode.Text.Trim
 
                 Dim q = (From element In m_context.tbl_mas_Warehouse
-                         Where element.IsActive = True
+                         Where element.IsActive = True And element.WhouseCode <> c
                          Select element).ToList
 
-                ' Deactivation is refused only when exactly one warehouse is active in the
-                ' database. The count comes from saved rows, not from this edit, and with zero or
-                ' two or more active rows the check passes.
-                If q.Count = 1 Then
+                ' Deactivation is refused only when no other warehouse is active in the
+                ' database. The count comes from saved rows, not from this edit.
+                If q.Count = 0 Then
                     MessageBox.Show("ไม่อนุญาติให้ยกเลิกคลังสินค้านี้" & vbNewLine & "(เนื่องจากระบบจำเป็นต้องคลังสินค้าอย่างน้อย 1 คลัง)", "ตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                     Return True
                 End If
@@ -387,7 +386,8 @@ Public Class frmMasterWarehouse
             rtn.Refer1Return = q.WhouseCode
             Return rtn
         Catch ex As Exception
-
+            ' A failed save leaves its entities tracked; a fresh context lets the next save start clean.
+            m_context = New DataEntities()
             rtn.value = False
             rtn.message = ex.Message
             Return rtn

@@ -221,4 +221,9 @@ Public Class frmPreviewBarcodeAll
         End Try
     End Sub
 
+    Private Sub frmPreviewBarcodeAll_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        m_report_50x25.Dispose()
+        m_report_85x60.Dispose()
+    End Sub
+
 End Class

@@ -67,4 +67,8 @@ Public Class frmPreviewBarcode_3C
             Cursor.Current = Cursors.Default
         End Try
     End Sub
+
+    Private Sub frmPreviewBarcode_3C_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        If m_report1 IsNot Nothing Then m_report1.Dispose()
+    End Sub
 End Class

@@ -44,7 +44,7 @@ Public Class frmPreviewPrintCompany
             Dim c As New rptCompanyData
 
             With c
-                .CompanyName = _objCompany.CompanyCode
+                .CompanyCode = _objCompany.CompanyCode
                 .CompanyName = _objCompany.CompanyName
                 .Address1 = _objCompany.CompanyAddress1
                 .Address2 = _objCompany.CompanyAddress2

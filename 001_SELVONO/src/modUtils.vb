@@ -325,6 +325,7 @@ Module modUtils
                     width = CInt(input.Size.Width / heightScale)
                 End If
                 returnImage = input.GetThumbnailImage(width, height, Nothing, Nothing)
+                input.Dispose()
             End If
             Return returnImage
         Catch ex As Exception
@@ -360,7 +361,7 @@ Module modUtils
                 Case Is = TypeCode.Boolean
                     Value = False
                 Case Is = TypeCode.DateTime
-                    Value = Nothing
+                    Value = Date.MinValue
                 Case Is = TypeCode.Byte
                     Value = 0
                 Case Is = TypeCode.Object
@@ -372,10 +373,10 @@ Module modUtils
             Case TypeCode.Int16, TypeCode.Int32,
      TypeCode.Int64, TypeCode.Single,
         TypeCode.Double, TypeCode.Decimal
-                ' Thousands separators are stripped, so "1,234.50" becomes "1234.50". Text that is
-                ' still not numeric becomes 0.
+                ' Thousands separators are stripped, so "1,234.50" becomes 1234.50, which an
+                ' integer type then rounds. Text that is still not numeric becomes 0.
                 Value = Value.ToString.Replace(",", "")
-                If Not IsNumeric(Value) Then Value = 0
+                If Not IsNumeric(Value) Then Value = 0 Else Value = CDec(Value)
 
         End Select
 

@@ -2,6 +2,7 @@
 ''' One record per printed company card. Unset fields keep defaults: Nothing for text and images.
 ''' </summary>
 Public Class rptCompanyData
+    Public CompanyCode As String
     Public CompanyName As String
     Public Address1 As String
     Public Address2 As String

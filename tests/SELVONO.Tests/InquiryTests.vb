@@ -85,6 +85,23 @@ Public Class InquiryTests
     End Sub
 
     <Fact>
+    Public Sub CancelOfALineAnotherUserCancelledReturnsNoStock()
+        Sale("IV1", "A001", 3, 300, 0, 0)
+        Stock("A001", "MAIN", 7)
+        Dim frm = OpenTask(Of frmIssueInquiry)(8)
+        Using db As New DataEntities
+            db.tbl_trx_Issue.Single.IsActive = False
+            db.SaveChanges()
+        End Using
+        Cancel(frm, 0, "ซ้ำ")
+
+        Using db As New DataEntities
+            Assert.Equal(7D, db.tbl_trx_Inventory.Single.OnhandQty)
+            Assert.Empty(db.tbl_trx_TransactionHistory)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ByDocumentCountsTheDocumentDiscountOnceAndReprintsInPreview()
         Sale("IV1", "A001", 3, 300, 30, 20)
         Sale("IV1", "B001", 1, 50, 0, 20)

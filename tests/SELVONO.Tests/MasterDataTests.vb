@@ -102,7 +102,12 @@ Public Class MasterDataTests
         frm.txtCode.Text = "02"
         frm.txtName.Text = ""
         Assert.Contains(Saving(frm.btnSaveOrder), Function(b) b.Contains("ไม่พบข้อมูล Name"))
-        Assert.Equal({"01", "99"}, New DataEntities().tbl_mas_ItemGroup.Select(Function(g) g.ItemGroupCode).OrderBy(Function(c) c).ToArray)
+        ' A name over the 200 characters the model allows fails at save; corrected, the next save goes through.
+        frm.txtName.Text = New String("x"c, 201)
+        Assert.DoesNotContain(Saving(frm.btnSaveOrder), Function(b) b.Contains("has been saved"))
+        frm.txtName.Text = "Snacks"
+        Assert.Contains(Saving(frm.btnSaveOrder), Function(b) b.Contains("02  has been saved"))
+        Assert.Equal({"01", "02", "99"}, New DataEntities().tbl_mas_ItemGroup.Select(Function(g) g.ItemGroupCode).OrderBy(Function(c) c).ToArray)
     End Sub
 
     <Fact>
@@ -136,6 +141,15 @@ Public Class MasterDataTests
         frm.chkActive.Checked = True
         Assert.Contains(Saving(frm.btnSaveOrder), Function(b) b.Contains("WH01  has been saved"))
         Assert.Equal("Main store", New DataEntities().tbl_mas_Warehouse.Single.WhouseName)
+        ' A new inactive warehouse while WH01 stays active; its first save fails on a name too long.
+        frm.btnNewOrder.PerformClick()
+        frm.txtWarehouseCode.Text = "WH02"
+        frm.txtWarehouseName.Text = New String("x"c, 201)
+        frm.chkActive.Checked = False
+        Assert.DoesNotContain(Saving(frm.btnSaveOrder), Function(b) b.Contains("has been saved"))
+        frm.txtWarehouseName.Text = "Spare"
+        Assert.Contains(Saving(frm.btnSaveOrder), Function(b) b.Contains("WH02  has been saved"))
+        Assert.False(New DataEntities().tbl_mas_Warehouse.Single(Function(w) w.WhouseCode = "WH02").IsActive)
     End Sub
 
     <Fact>
@@ -145,12 +159,17 @@ Public Class MasterDataTests
         Assert.Contains(Saving(frm.btnSaveUser), Function(b) b.Contains("ไม่พบข้อมูล ชื่อบริษัท/ร้าน"))
         frm.txtCompanyName.Text = "Shop One"
         frm.txtContact.Text = "Khun Somchai"
-        frm.pbPictureThumbnail.Tag = imageToByteArray(New Bitmap(40, 20))
+        Dim logo As New Bitmap(40, 20)
+        logo.SetPixel(0, 0, Color.Red)
+        frm.pbPictureThumbnail.Tag = imageToByteArray(logo)
         frm.btnRotageLeft.PerformClick()
         Assert.Contains(Saving(frm.btnSaveUser), Function(b) b.Contains("บันทึกข้อมูลเรียบร้อย"))
         Dim company = New DataEntities().tbl_mas_Company.Single
         Assert.Equal("Shop One", company.CompanyName)
-        Assert.Equal(New Size(20, 40), byteArrayToImage(company.Logo).Size)
+        Dim saved = CType(byteArrayToImage(company.Logo), Bitmap)
+        Assert.Equal(New Size(20, 40), saved.Size)
+        ' Turned to the left: the top-left corner is now the bottom-left one.
+        Assert.Equal(Color.Red.ToArgb, saved.GetPixel(0, 39).ToArgb)
 
         Dim preview As frmPreviewPrintCompany = Nothing
         Dim timer As New Timer With {.Interval = 50}
@@ -162,6 +181,9 @@ Public Class MasterDataTests
         Assert.Empty(Answering(Sub() frm.btnPrintCustomer.PerformClick()))
         timer.Dispose()
         Assert.IsType(Of rptCompany)(preview.CrystalReportViewer1.ReportSource)
+        Dim card = CType(GetType(CrystalDecisions.CrystalReports.Engine.ReportDocument).GetProperty("DataSource", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            GetValue(preview.CrystalReportViewer1.ReportSource), List(Of rptCompanyData)).Single
+        Assert.Equal({"001", "Shop One"}, {card.CompanyCode, card.CompanyName})
 
         frm.btnClearImage.PerformClick()
         Saving(frm.btnSaveUser)
@@ -185,6 +207,17 @@ Public Class MasterDataTests
         frm.btnNewUser.PerformClick()
         Assert.Equal(1, Searching(Sub() frm.btnBrowseProduct.PerformClick(), "ทั่วไป"))
         Assert.Equal("Somying", frm.txtFirstName.Text)
+        ' A new user under a taken code fails; under a free one the next save goes through.
+        frm.btnNewUser.PerformClick()
+        frm.txtUserCode.Text = "admin"
+        frm.txtPassword.Text = "pw"
+        frm.txtFirstName.Text = "Second"
+        frm.txtLastName.Text = "Clerk"
+        Searching(Sub() frm.btnUserGroup.PerformClick(), "ทั่วไป")
+        Assert.Contains(Saving(frm.btnSaveUser), Function(b) b.StartsWith("Error"))
+        frm.txtUserCode.Text = "clerk2"
+        Assert.Contains(Saving(frm.btnSaveUser), Function(b) b.Contains("บันทึกข้อมูลเรียบร้อย"))
+        Assert.Equal("admin", New DataEntities().tbl_mas_Users.Single(Function(u) u.UserCode = "admin").Password)
     End Sub
 
     <Fact>
@@ -200,6 +233,12 @@ Public Class MasterDataTests
         row("frmMasterItemGroup").Cells("IsAccess").Value = True
         Saving(frm.btnSavePermission)
         Assert.True(CBool(row("frmMasterUnit").Cells("IsAccess").Value))
+        ' A code typed without browsing must belong to a user.
+        frm.Close()
+        Dim typed = Open(Of frmMasterUserPermission)(main.RadListControlOption, 2)
+        typed.txtUserCode.Text = "ghost"
+        Assert.Contains(Saving(typed.btnSavePermission), Function(b) b.Contains("ไม่พบข้อมูล"))
+        Assert.False(db.tbl_mas_PermissionUser.Any(Function(p) p.UserCode = "ghost"))
         Dim company = db.tbl_mas_PermissionFunction.Single(Function(f) f.FuntionID = "frmMasterCompany").ROWID
         db.tbl_mas_PermissionUser.RemoveRange(db.tbl_mas_PermissionUser.Where(Function(p) p.UserCode = "clerk" AndAlso p.FunctionKey = company))
         db.SaveChanges()

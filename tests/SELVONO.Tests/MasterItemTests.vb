@@ -98,6 +98,12 @@ Public Class MasterItemTests
         Assert.Equal("990001", frm.txtItemCode.Text)
         frm.txtItemDescription1.Text = "ทั่วไป"
         Assert.Contains("990001", Save(frm))
+        ' The rotate button turns the picture to the left: the top-left corner becomes the bottom-left one.
+        Dim picture As New Drawing.Bitmap(40, 20)
+        picture.SetPixel(0, 0, Drawing.Color.Red)
+        frm.pbPictureThumbnail.Tag = imageToByteArray(picture)
+        frm.btnRotageLeft.PerformClick()
+        Assert.Equal(Drawing.Color.Red.ToArgb, CType(byteArrayToImage(frm.pbPictureThumbnail.Tag), Drawing.Bitmap).GetPixel(0, 39).ToArgb)
 
         frm.btnNewOrder.PerformClick()
         Assert.Equal("*** กรุณาเลือกประเภทสินค้า", frm.lblMessageGenerateCode.Text)
