@@ -151,7 +151,7 @@ Public Class FrmDownUpdateFiles
             InitialDataControl()
 
             lblApplicationId.Text = m_ApplicationId
-            lblCurrentVersion.Text = m_currentMajor.ToString & "." & m_currentBuild.ToString & m_currentRevision.ToString
+            lblCurrentVersion.Text = m_currentMajor.ToString & "." & m_currentBuild.ToString & "." & m_currentRevision.ToString
             RadWaitingBar1.ResetWaiting()
             RadWaitingBar1.StartWaiting()
             If bwCheckConnection.IsBusy <> True Then
@@ -236,7 +236,7 @@ Public Class FrmDownUpdateFiles
                     lblShowTextNewVersion.Visible = True
 
                     With m_currentUpdateHeader
-                        lblNewVersion.Text = .MajorVersion.ToString & "." & .BuildVersion.ToString & .RevisionVersion.ToString
+                        lblNewVersion.Text = .MajorVersion.ToString & "." & .BuildVersion.ToString & "." & .RevisionVersion.ToString
                         lblReleaseDate.Text = .ReleaseDate.ToString("dd/MM/yyyy")
                         lblFileSize.Text = (.TotalSize / 1000000).ToString("#,##0.00") & " MB"
                         lblReleaseBy.Text = .ReleaseBy

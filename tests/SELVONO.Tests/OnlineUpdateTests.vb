@@ -40,7 +40,7 @@ Public Class OnlineUpdateTests
         OpenUpdater()
 
         Assert.True(WaitUntil(Function() Ctl("btnUpdate").Enabled), Ctl("txtStatusConnect").Text)
-        Assert.Equal("1.01", Ctl("lblNewVersion").Text)
+        Assert.Equal("1.0.1", Ctl("lblNewVersion").Text)
         Assert.Equal("tester", Ctl("lblReleaseBy").Text)
         Assert.Equal("แก้ไขรายงาน", Ctl("lblUpdateInfo").Text)
         Dim result = Download()
