@@ -361,7 +361,7 @@ Public Class FrmDownUpdateFiles
                         i.Dispose()
 
                     Catch ex As Exception
-
+                        Return New clsResultUpdate With {.value = False, .message = "ไม่สามารถเขียนไฟล์อัพเดตได้" & vbCrLf & ex.Message}
                     End Try
                 Next
             Catch ex As Exception

@@ -77,6 +77,19 @@ Public Class OnlineUpdateTests
         Assert.False(File.Exists(Path.Combine(m_root, "outside.txt")))
     End Sub
 
+    <Fact>
+    Public Sub FileThatCannotBeWrittenFailsTheUpdate()
+        File.WriteAllText(Path.Combine(Release("1.0.1"), "SELVONO.exe"), "new")
+        ' A folder where the file goes: the updater cannot create the file.
+        Directory.CreateDirectory(Path.Combine(m_program, "SELVONO.exe"))
+        OpenUpdater()
+
+        Assert.True(WaitUntil(Function() Ctl("btnUpdate").Enabled), Ctl("txtStatusConnect").Text)
+        Dim result = Download()
+        Assert.False(result.value)
+        Assert.NotEmpty(result.message)
+    End Sub
+
     ' <release>/S-STOCK-COMPACT/<version>, as the stand-in reads it.
     Private Function Release(version As String) As String
         Return Directory.CreateDirectory(Path.Combine(m_root, "release", "S-STOCK-COMPACT", version)).FullName
