@@ -362,6 +362,8 @@ Public Class FrmDownUpdateFiles
 
                     Catch ex As Exception
                         Return New clsResultUpdate With {.value = False, .message = "ไม่สามารถเขียนไฟล์อัพเดตได้" & vbCrLf & ex.Message}
+                    Finally
+                        If i IsNot Nothing Then i.Dispose()
                     End Try
                 Next
             Catch ex As Exception
