@@ -39,6 +39,13 @@ Public Class FrmDownUpdateFiles
             lblProgresstext.Text = txt
         End If
     End Sub
+    Sub CheckProgressCrossThread(ByVal value As Integer)
+        If rdProcess.InvokeRequired = True Then
+            Me.BeginInvoke(New Action(Of Integer)(AddressOf CheckProgressCrossThread), value)
+        Else
+            rdProcess.Value1 = value
+        End If
+    End Sub
 
 
     Private m_update_service As SELRETORControlService.OnlineUpdateServiceClient
@@ -309,7 +316,7 @@ Public Class FrmDownUpdateFiles
             Dim currentCount As Integer = 0
 
 
-            rdProcess.Value1 = 0
+            CheckProgressCrossThread(0)
             CheckUICrossThread("Downloading... 0/" & m_currentUpdateHeader.ListFileRowId.Count.ToString)
 
             ' Download files update 
@@ -334,9 +341,9 @@ Public Class FrmDownUpdateFiles
                 CheckUICrossThread("Downloading... " & currentCount.ToString & "/" & m_currentUpdateHeader.ListFileRowId.Count.ToString)
 
                 If progresspercent > 100 Then
-                    rdProcess.Value1 = 100
+                    CheckProgressCrossThread(100)
                 Else
-                    rdProcess.Value1 = CInt(progresspercent)
+                    CheckProgressCrossThread(CInt(progresspercent))
                 End If
 
             Next

@@ -90,6 +90,17 @@ Public Class OnlineUpdateTests
         Assert.NotEmpty(result.message)
     End Sub
 
+    <Fact>
+    Public Sub ShownUpdaterSetsItsProgressOnItsOwnThread()
+        File.WriteAllText(Path.Combine(Release("1.0.1"), "SELVONO.txt"), "new")
+        OpenUpdater()
+
+        Assert.True(WaitUntil(Function() Ctl("btnUpdate").Enabled), Ctl("txtStatusConnect").Text)
+        Dim result = DownloadShown()
+        Assert.True(result.value, result.message)
+        Assert.True(WaitUntil(Function() CObj(Ctl("rdProcess")).Value1 = 100))
+    End Sub
+
     ' <release>/S-STOCK-COMPACT/<version>, as the stand-in reads it.
     Private Function Release(version As String) As String
         Return Directory.CreateDirectory(Path.Combine(m_root, "release", "S-STOCK-COMPACT", version)).FullName
@@ -100,6 +111,22 @@ Public Class OnlineUpdateTests
         Dim work = Threading.Tasks.Task.Run(Function() CObj(m_form).DownloadAndUpdate())
         Assert.True(WaitUntil(Function() work.IsCompleted, 60), "the download did not end")
         Return work.Result
+    End Function
+
+    ' Download with the form shown (without its Load, which reads the command line), its progress shown as
+    ' btnUpdate shows it, and cross-thread calls checked: a shown control changed off the form's thread then throws.
+    Private Function DownloadShown() As Object
+        m_form.GetType.GetEvent("Load").RemoveEventHandler(m_form, [Delegate].CreateDelegate(GetType(EventHandler), m_form, "FrmDownUpdateFiles_Load"))
+        m_form.Show()
+        Ctl("rdProcess").Visible = True
+        Ctl("lblProgresstext").Visible = True
+        Dim checks = Control.CheckForIllegalCrossThreadCalls
+        Control.CheckForIllegalCrossThreadCalls = True
+        Try
+            Return Download()
+        Finally
+            Control.CheckForIllegalCrossThreadCalls = checks
+        End Try
     End Function
 
     Private Function Ctl(name As String) As Control
