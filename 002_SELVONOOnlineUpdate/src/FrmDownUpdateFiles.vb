@@ -325,11 +325,11 @@ Public Class FrmDownUpdateFiles
                 Dim result As SELRETORControlService.ResultGetFileUpdate = m_update_service.getFileUpdate(fId)
 
                 If result.isSuccess = False Then
-                    InitialDataControl()
+                    If Me.InvokeRequired = True Then Me.BeginInvoke(New MethodInvoker(AddressOf InitialDataControl)) Else InitialDataControl()
                     Return New clsResultUpdate With {.value = False, .message = "ไม่สามารถดาวน์โหลดไฟล์กับเซิร์ฟเวอร์ได้" & vbCrLf & result.message}
                 End If
                 If result.result Is Nothing Then
-                    InitialDataControl()
+                    If Me.InvokeRequired = True Then Me.BeginInvoke(New MethodInvoker(AddressOf InitialDataControl)) Else InitialDataControl()
                     Return New clsResultUpdate With {.value = False, .message = "ไม่พบรายละเอียดไฟล์สำหรับการอัพเดต"}
                 End If
 

@@ -101,6 +101,20 @@ Public Class OnlineUpdateTests
         Assert.True(WaitUntil(Function() CObj(Ctl("rdProcess")).Value1 = 100))
     End Sub
 
+    <Fact>
+    Public Sub FileGoneFromTheServerFailsTheDownloadAndResetsTheForm()
+        Dim file = Path.Combine(Release("1.0.1"), "SELVONO.txt")
+        IO.File.WriteAllText(file, "new")
+        OpenUpdater()
+
+        Assert.True(WaitUntil(Function() Ctl("btnUpdate").Enabled), Ctl("txtStatusConnect").Text)
+        IO.File.Delete(file)
+        Dim result = DownloadShown()
+        Assert.False(result.value)
+        Assert.StartsWith("ไม่สามารถดาวน์โหลดไฟล์กับเซิร์ฟเวอร์ได้", result.message)
+        Assert.True(WaitUntil(Function() Not Ctl("btnUpdate").Enabled))
+    End Sub
+
     ' <release>/S-STOCK-COMPACT/<version>, as the stand-in reads it.
     Private Function Release(version As String) As String
         Return Directory.CreateDirectory(Path.Combine(m_root, "release", "S-STOCK-COMPACT", version)).FullName
