@@ -507,8 +507,8 @@ Public Class frmImportExcelData
                 If cell_A.value() Is Nothing OrElse cell_A.value.Equals("") Then Exit For
                 Dim data As DataImport = New DataImport
                 With data
-                    ' Only the item code is upper-cased and trimmed. Other text is kept as
-                    ' entered.
+                    ' Only the item code is upper-cased. It and the group and unit codes are
+                    ' trimmed; other text is kept as entered.
                     .Itemcode = ValData(cells.Cells(row, "A").Value(), TypeCode.String).ToString.ToUpper.Trim
                     .ItemDescription1 = ValData(cells.Cells(row, "B").Value(), TypeCode.String)
                     .ItemDescription2 = ValData(cells.Cells(row, "C").Value(), TypeCode.String)
@@ -516,9 +516,9 @@ Public Class frmImportExcelData
                     ' read fails with nothing bound.
                     .SaleValue = Decimal.Parse(If(cells.Cells(row, "D").Value(), 0))
                     .UnitCost = Decimal.Parse(If(cells.Cells(row, "E").Value(), 0))
-                    .ItemGroupCode = ValData(cells.Cells(row, "F").Value(), TypeCode.String)
+                    .ItemGroupCode = ValData(cells.Cells(row, "F").Value(), TypeCode.String).ToString.Trim
                     .ItemGroupName = ValData(cells.Cells(row, "G").Value(), TypeCode.String)
-                    .UnitCode = ValData(cells.Cells(row, "H").Value(), TypeCode.String)
+                    .UnitCode = ValData(cells.Cells(row, "H").Value(), TypeCode.String).ToString.Trim
                     .Quantity = Decimal.Parse(If(cells.Cells(row, "I").Value(), 0))
                     .Minimum = Decimal.Parse(If(cells.Cells(row, "J").Value(), 0))
                     .Maximum = Decimal.Parse(If(cells.Cells(row, "K").Value(), 0))
