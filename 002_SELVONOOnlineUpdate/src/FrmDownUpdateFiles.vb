@@ -68,7 +68,6 @@ Public Class FrmDownUpdateFiles
 
     Private Sub bwCheckConnection_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
         Try
-            Dim Worker As System.ComponentModel.BackgroundWorker = CType(sender, System.ComponentModel.BackgroundWorker)
             Try
                 Dim result As SELRETORControlService.resultDataContract = m_update_service.CheckConnectionServer()
                 e.Result = result
@@ -108,7 +107,6 @@ Public Class FrmDownUpdateFiles
 
     Private Sub bwCheckVersion_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
         Try
-            Dim Worker As System.ComponentModel.BackgroundWorker = CType(sender, System.ComponentModel.BackgroundWorker)
             Dim result As SELRETORControlService.resultCheckNewUpdate = m_update_service.CheckNewUpdate(lblApplicationId.Text, m_currentMajor, m_currentBuild, m_currentRevision)
             e.Result = result
         Catch ex As Exception
@@ -311,8 +309,7 @@ Public Class FrmDownUpdateFiles
             End If
 
             Dim listFileUpdate As New List(Of SELRETORControlService.filesUpdateDataContract)
-            Dim currentFile As String = ""
-            Dim i As FileStream
+            Dim updateStream As FileStream
             Dim currentCount As Integer = 0
 
 
@@ -360,17 +357,17 @@ Public Class FrmDownUpdateFiles
                         If Not IsInsideFolder(m_ApplicationPath, targetFile) Then
                             Continue For
                         End If
-                        i = New FileStream(targetFile, IO.FileMode.Create, IO.FileAccess.Write, IO.FileShare.ReadWrite)
-                        For Each byes As Byte() In fUpdate.ListOfFile
-                            i.Write(byes, 0, byes.Length)
+                        updateStream = New FileStream(targetFile, IO.FileMode.Create, IO.FileAccess.Write, IO.FileShare.ReadWrite)
+                        For Each chunk As Byte() In fUpdate.ListOfFile
+                            updateStream.Write(chunk, 0, chunk.Length)
                         Next
-                        i.Close()
-                        i.Dispose()
+                        updateStream.Close()
+                        updateStream.Dispose()
 
                     Catch ex As Exception
                         Return New clsResultUpdate With {.value = False, .message = "ไม่สามารถเขียนไฟล์อัพเดตได้" & vbCrLf & ex.Message}
                     Finally
-                        If i IsNot Nothing Then i.Dispose()
+                        If updateStream IsNot Nothing Then updateStream.Dispose()
                     End Try
                 Next
             Catch ex As Exception
@@ -401,7 +398,6 @@ Public Class FrmDownUpdateFiles
 #Region "BackgroundWorker"
     Private Sub bwDownloadAndInstall_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
         Try
-            Dim Worker As System.ComponentModel.BackgroundWorker = CType(sender, System.ComponentModel.BackgroundWorker)
             Dim result As clsResultUpdate = DownloadAndUpdate()
             e.Result = result
         Catch ex As Exception
@@ -428,13 +424,12 @@ Public Class FrmDownUpdateFiles
                             MessageBox.Show("อัพเดตเรียบร้อย", "Successfully", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
                             ' open program
                             Dim processStartInfo As ProcessStartInfo = New ProcessStartInfo
-                            Dim p As Process = New Process
 
                             With processStartInfo
                                 .FileName = Path.Combine(m_ApplicationPath, m_exeFileName)
                             End With
 
-                            p = Process.Start(processStartInfo)
+                            Process.Start(processStartInfo)
                             Application.Exit()
                         Else
                             ' Fail
