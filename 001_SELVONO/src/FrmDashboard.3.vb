@@ -1,5 +1,3 @@
-Imports SELVONO.Classes
-
 Partial Public Class FrmDashboard
     Inherits Telerik.WinControls.UI.RadForm
 

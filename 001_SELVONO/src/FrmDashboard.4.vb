@@ -1,5 +1,4 @@
 Imports System.Data.Entity.Core.Objects
-Imports SELVONO.vbHelper
 Partial Public Class FrmDashboard
     Inherits Telerik.WinControls.UI.RadForm
 

@@ -1,4 +1,3 @@
-Imports SELVONO.ClassSystemUtility
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmMasterItem
     Inherits Telerik.WinControls.UI.RadForm

@@ -1,6 +1,4 @@
 Imports SELVONO.modUtils
-Imports SELVONO.DBConfig
-Imports SELVONO.modCenter
 Imports System.Data.Entity
 Imports Telerik.WinControls
 Imports Telerik.WinControls.UI
