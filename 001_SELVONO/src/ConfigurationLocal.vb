@@ -37,13 +37,13 @@ Public Class ConfigurationLocal
             ' written here must already exist in the file.
             Dim __settings As KeyValueConfigurationCollection = __config.AppSettings.Settings
             'Write
-            __settings(m_DatabasePath).Value = Me._database_path
-            __settings(m_PrinterBarcode).Value = Me._printer_barcode
-            __settings(m_PrinterSlip).Value = Me._printer_slip
-            __settings(m_DefaultIssuePrint).Value = Me._default_issue_print
-            __settings(m_PaperSize_50x25).Value = Me._paper_size_50x25
-            __settings(m_PaperSize_85x60).Value = Me._paper_size_85x60
-            __settings(m_PaperSize_32x25).Value = Me._paper_size_32x25
+            __settings(m_DatabasePath).Value = Me.database_path
+            __settings(m_PrinterBarcode).Value = Me.printer_barcode
+            __settings(m_PrinterSlip).Value = Me.printer_slip
+            __settings(m_DefaultIssuePrint).Value = Me.default_issue_print
+            __settings(m_PaperSize_50x25).Value = Me.paper_size_50x25
+            __settings(m_PaperSize_85x60).Value = Me.paper_size_85x60
+            __settings(m_PaperSize_32x25).Value = Me.paper_size_32x25
             ' Modified writes only the entries that changed.
             __config.Save(ConfigurationSaveMode.Modified)
             ' ConfigurationManager.AppSettings is cached. Without this refresh, LoadConfigSetting
@@ -63,16 +63,16 @@ Public Class ConfigurationLocal
     ''' </summary>
     Public Sub LoadConfigSetting()
         Try
-            Dim __apA As System.Collections.Specialized.NameValueCollection = System.Configuration.ConfigurationManager.AppSettings
+            Dim appSettings As System.Collections.Specialized.NameValueCollection = System.Configuration.ConfigurationManager.AppSettings
 
             ' A missing key gives Nothing, not an error, so any property may be Nothing.
-            Me._database_path = __apA(Me.m_DatabasePath)
-            Me._printer_barcode = __apA(Me.m_PrinterBarcode)
-            Me._printer_slip = __apA(Me.m_PrinterSlip)
-            Me._default_issue_print = __apA(Me.m_DefaultIssuePrint)
-            Me._paper_size_50x25 = __apA(Me.m_PaperSize_50x25)
-            Me._paper_size_85x60 = __apA(Me.m_PaperSize_85x60)
-            Me._paper_size_32x25 = __apA(Me.m_PaperSize_32x25)
+            Me.database_path = appSettings(Me.m_DatabasePath)
+            Me.printer_barcode = appSettings(Me.m_PrinterBarcode)
+            Me.printer_slip = appSettings(Me.m_PrinterSlip)
+            Me.default_issue_print = appSettings(Me.m_DefaultIssuePrint)
+            Me.paper_size_50x25 = appSettings(Me.m_PaperSize_50x25)
+            Me.paper_size_85x60 = appSettings(Me.m_PaperSize_85x60)
+            Me.paper_size_32x25 = appSettings(Me.m_PaperSize_32x25)
         Catch ex As Exception
             Throw ex
         End Try

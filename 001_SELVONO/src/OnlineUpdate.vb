@@ -5,7 +5,7 @@ Module OnlineUpdate
 
             Dim vSTARTUP_PATH As String
             Dim vAppmajor As Integer = 0
-            Dim vAppminor As Integer = 0
+            Dim vAppbuild As Integer = 0
             Dim vApprevision As Integer = 0
             Dim vAppFilename As String = ""
             Dim vLocalIdProcess As Integer = 0
@@ -14,7 +14,7 @@ Module OnlineUpdate
             ' keep it a single argument.
             vSTARTUP_PATH = System.Windows.Forms.Application.StartupPath.Replace(" ", "$#")
             vAppmajor = My.Application.Info.Version.Major
-            vAppminor = My.Application.Info.Version.Build
+            vAppbuild = My.Application.Info.Version.Build
             vApprevision = My.Application.Info.Version.Revision
             Dim fn As String = System.Environment.GetCommandLineArgs(0)
             vAppFilename = System.IO.Path.GetFileName(fn)
@@ -22,7 +22,7 @@ Module OnlineUpdate
 
             ' Argument order is application ID, path, the three version numbers, file name, then
             ' process ID.
-            System.Diagnostics.Process.Start(System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "SELVONO.OnlineUpdate.exe"), modUtils.SELRETORCurrentApplicationId & " " & vSTARTUP_PATH & " " & vAppmajor & " " & vAppminor & " " & vApprevision & " " & vAppFilename & " " & vLocalIdProcess)
+            System.Diagnostics.Process.Start(System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "SELVONO.OnlineUpdate.exe"), modUtils.SELRETORCurrentApplicationId & " " & vSTARTUP_PATH & " " & vAppmajor & " " & vAppbuild & " " & vApprevision & " " & vAppFilename & " " & vLocalIdProcess)
         Catch ex As Exception
             Throw ex
         End Try

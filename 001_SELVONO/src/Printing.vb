@@ -3,7 +3,6 @@ Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.ReportSource
 Imports CrystalDecisions.Shared
 Imports Telerik.WinControls
-Imports SELVONO.InfoData
 
 ''' <summary>
 ''' Builds Crystal Reports documents for issue invoices, packing lists and customer address sheets.
@@ -76,7 +75,6 @@ Public Class Printing
                         .IssueRunning = objItem.IssueRunning
                         .CompanyName = objCompany.CompanyName
                         .CompanyNameEng = objCompany.CompanyNameEng
-                        .CompanyAddressEng = objCompany.CompanyNameEng
                         .CompanyBranchName = objCompany.BranchName
                         .CompanyAddress1 = objCompany.CompanyAddress1
                         .CompanyAddress2 = objCompany.CompanyAddress2
@@ -112,31 +110,31 @@ Public Class Printing
             Next
             '---------------------------------------------------------------------------------------------------------
             '2018-05-19 Issue#1069 ใส่จำนวน VAT Amount พิมพ์ขึ้นในใบแจ้งค่าบริการ ไม่แจกแจงในตาราง
-            Dim lisReportDocument As Object
+            Dim objReportDocument As Object
             ' Both layouts receive the same data and differ only in the template used.
             If pIncludeVat = True Then
-                lisReportDocument = New rptIssueInvoiceWithVAT
+                objReportDocument = New rptIssueInvoiceWithVAT
             Else
-                lisReportDocument = New rptIssueInvoice
+                objReportDocument = New rptIssueInvoice
             End If
 
             ' Preview blocks on ShowDialog until the viewer closes. Otherwise the report goes
             ' straight to the slip printer with no dialog.
             If pPreview = True Then
                 Dim objView As New frmShowReport
-                lisReportDocument.SetDataSource(lisSummaryIssue)
+                objReportDocument.SetDataSource(lisSummaryIssue)
                 With objView
-                    .ReportInvoice = lisReportDocument
+                    .ReportInvoice = objReportDocument
                     .WindowState = FormWindowState.Normal
                     .ShowDialog()
                 End With
                 objView.Dispose()
             Else
-                lisReportDocument.SetDataSource(lisSummaryIssue)
-                ' lisReportDocument is declared As Object, so SetDataSource and
+                objReportDocument.SetDataSource(lisSummaryIssue)
+                ' objReportDocument is declared As Object, so SetDataSource and
                 ' ReportClientDocument are bound at run time, and both report classes must expose
                 ' them.
-                Dim rptDoc As CrystalDecisions.ReportAppServer.ClientDoc.ISCDReportClientDocument = lisReportDocument.ReportClientDocument
+                Dim rptDoc As CrystalDecisions.ReportAppServer.ClientDoc.ISCDReportClientDocument = objReportDocument.ReportClientDocument
                 Dim TObjPrintOptions As CrystalDecisions.ReportAppServer.Controllers.PrintReportOptions = New CrystalDecisions.ReportAppServer.Controllers.PrintReportOptions()
                 Dim PrintObjOptions As CrystalDecisions.ReportAppServer.ReportDefModel.PrintOptions = New CrystalDecisions.ReportAppServer.ReportDefModel.PrintOptions
 
@@ -155,7 +153,7 @@ Public Class Printing
                 CType(rptDoc.PrintOutputController, CrystalDecisions.ReportAppServer.Controllers.ISCRPrintOutputController).PrintReport(TObjPrintOptions)
 
             End If
-            lisReportDocument.Dispose()
+            objReportDocument.Dispose()
 
             Return ""
 
@@ -210,7 +208,6 @@ Public Class Printing
                         .IssueRunning = objItem.IssueRunning
                         .CompanyName = objCompany.CompanyName
                         .CompanyNameEng = objCompany.CompanyNameEng
-                        .CompanyAddressEng = objCompany.CompanyNameEng
                         .CompanyBranchName = objCompany.BranchName
                         .CompanyAddress1 = objCompany.CompanyAddress1
                         .CompanyAddress2 = objCompany.CompanyAddress2
@@ -335,7 +332,6 @@ Public Class Printing
                     .CompanyPostalCode = objCompany.PostalCode
                     .CompanyMobile = objCompany.Telephone
                     .CompanyContact = objCompany.CompanyContact
-                    Dim objRender1 As New RenderBarcode
                     ' The company QR code encodes the CompanyContact text.
                     .CompanyQRCodeWebSite = objRender.generateQRCode(objCompany.CompanyContact)
                 End With
@@ -344,16 +340,16 @@ Public Class Printing
             '---------------------------------------------------------------------------------------------------------
 
             Dim objView As New frmShowReport
-            Dim objPackingList As New rptCustomerAddressA5
-            objPackingList.SetDataSource(lisAddress)
+            Dim objAddressReport As New rptCustomerAddressA5
+            objAddressReport.SetDataSource(lisAddress)
 
             With objView
-                .ReportInvoice = objPackingList
+                .ReportInvoice = objAddressReport
                 .WindowState = FormWindowState.Normal
                 .ShowDialog()
             End With
             objView.Dispose()
-            objPackingList.Dispose()
+            objAddressReport.Dispose()
 
             Return ""
 

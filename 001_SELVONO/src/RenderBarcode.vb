@@ -16,21 +16,20 @@ Public Class RenderBarcode
     ''' <returns>Byte()</returns>
     Public Function generate1D(pValue As String) As Byte()
         Try
-            Dim eanWriter = New Code128Writer()
+            Dim code128Writer = New Code128Writer()
             Dim hint = New Dictionary(Of EncodeHintType, Object)()
             hint.Add(EncodeHintType.CHARACTER_SET, "UTF-8")
             ' Encode throws for content Code 128 cannot hold, so bad input fails here before any
             ' image is drawn.
-            Dim eanMatrix As BitMatrix = eanWriter.encode(pValue, BarcodeFormat.CODE_128, 500, 500, hint)
-            Dim Writer As New BarcodeWriter
-            Dim qr_write As New BarcodeWriter()
-            qr_write.Format = BarcodeFormat.CODE_128
+            Dim code128Matrix As BitMatrix = code128Writer.encode(pValue, BarcodeFormat.CODE_128, 500, 500, hint)
+            Dim barcodeWriter As New BarcodeWriter()
+            barcodeWriter.Format = BarcodeFormat.CODE_128
             ' PureBarcode leaves out the readable text under the bars.
-            qr_write.Options.PureBarcode = True
+            barcodeWriter.Options.PureBarcode = True
             ' A new writer is made on every call, so this Add cannot collide with an existing hint
             ' key.
-            qr_write.Options.Hints.Add(EncodeHintType.CHARACTER_SET, "UTF-8")
-            Dim bm As Bitmap = qr_write.Write(pValue)
+            barcodeWriter.Options.Hints.Add(EncodeHintType.CHARACTER_SET, "UTF-8")
+            Dim bm As Bitmap = barcodeWriter.Write(pValue)
             Dim converter As ImageConverter = New ImageConverter
             Dim ImgData As Object = converter.ConvertTo(bm, GetType(Byte()))
             bm.Dispose()

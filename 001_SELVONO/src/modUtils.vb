@@ -104,8 +104,7 @@ Module modUtils
                 .DataSource = g_database_path,
                 .Password = "1stLogin"
             }.ConnectionString
-            Dim connectionString = builder.ConnectionString
-            g_sqlconnectionstring = connectionString
+            g_sqlconnectionstring = builder.ConnectionString
        
         Catch ex As Exception
             Throw ex
@@ -393,10 +392,10 @@ Module modUtils
 
             ' Exiting here lets these calls run before the main window exists.
             If MOD_MDI_ACTIVE Is Nothing Then Exit Sub
-            Dim stepEntinity As Telerik.WinControls.Primitives.FillPrimitive
-            stepEntinity = CType(CType(MOD_MDI_ACTIVE.RadStatusStrip1.StatusBarElement, RadElement).Children(1), Telerik.WinControls.Primitives.FillPrimitive)
-            If stepEntinity IsNot Nothing Then
-                stepEntinity.BackColor = Color.FromArgb(238, 83, 21)
+            Dim statusFill As Telerik.WinControls.Primitives.FillPrimitive
+            statusFill = CType(MOD_MDI_ACTIVE.RadStatusStrip1.StatusBarElement.Children(1), Telerik.WinControls.Primitives.FillPrimitive)
+            If statusFill IsNot Nothing Then
+                statusFill.BackColor = Color.FromArgb(238, 83, 21)
             End If
             MOD_MDI_ACTIVE.RadWaitingBarElement1.StartWaiting()
             MOD_MDI_ACTIVE.RadWaitingBarElement1.ResetWaiting()
@@ -411,12 +410,12 @@ Module modUtils
 
 
             If MOD_MDI_ACTIVE Is Nothing Then Exit Sub
-            Dim stepEntinity As Telerik.WinControls.Primitives.FillPrimitive
-            stepEntinity = CType(CType(MOD_MDI_ACTIVE.RadStatusStrip1.StatusBarElement, RadElement).Children(1), Telerik.WinControls.Primitives.FillPrimitive)
-            If stepEntinity IsNot Nothing Then
+            Dim statusFill As Telerik.WinControls.Primitives.FillPrimitive
+            statusFill = CType(MOD_MDI_ACTIVE.RadStatusStrip1.StatusBarElement.Children(1), Telerik.WinControls.Primitives.FillPrimitive)
+            If statusFill IsNot Nothing Then
                 ' This is the same primitive DisplayEdtion colours, so stopping replaces the
                 ' edition colour with SteelBlue.
-                stepEntinity.BackColor = Color.SteelBlue
+                statusFill.BackColor = Color.SteelBlue
             End If
             MOD_MDI_ACTIVE.RadWaitingBarElement1.StopWaiting()
             MOD_MDI_ACTIVE.RadWaitingBarElement1.ResetWaiting()
@@ -447,8 +446,6 @@ Module modUtils
 
             Dim pd As New System.Drawing.Printing.PrintDocument
             Dim PaperSizeID As Integer = 0
-            Dim SearchName As String = ""
-            Dim PaperRawKind As String = ""
 
             pd.PrinterSettings.PrinterName = PrinterName
 
@@ -456,11 +453,8 @@ Module modUtils
             ' returned.
             For iPaperSize As Integer = 0 To pd.PrinterSettings.PaperSizes.Count - 1
 
-                SearchName = PaperSizeName
-
-                If pd.PrinterSettings.PaperSizes(iPaperSize).PaperName = SearchName Then
-                    Dim valueRaw As Integer = pd.PrinterSettings.PaperSizes(iPaperSize).RawKind
-                    PaperSizeID = valueRaw
+                If pd.PrinterSettings.PaperSizes(iPaperSize).PaperName = PaperSizeName Then
+                    PaperSizeID = pd.PrinterSettings.PaperSizes(iPaperSize).RawKind
                     Exit For
                 End If
 
