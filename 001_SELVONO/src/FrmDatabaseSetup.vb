@@ -32,7 +32,6 @@ Public Class FrmDatabaseSetup
     Private Sub LoadCurrentConfig()
         Try
             _objConfig.LoadConfigSetting()
-            Dim temp$ = ""
             ' An empty or whitespace-only stored path falls back to g_database_path.
             If _objConfig.database_path Is Nothing OrElse _objConfig.database_path.Trim = "" Then
                 lblCurrentPath.Text = g_database_path
@@ -101,7 +100,6 @@ Public Class FrmDatabaseSetup
             openFileDialog.Filter = "ไฟล์ฐานข้อมูล|*.sdf"
             If (openFileDialog.ShowDialog(Me) = DialogResult.OK) Then
                 Cursor.Current = Cursors.WaitCursor
-                Dim fn$ = openFileDialog.FileName
                 Try
                     ' Opening the file proves it can be read before its path is accepted; the
                     ' stream is closed in Finally either way.

@@ -159,7 +159,7 @@ Public Class FrmDialogCancelIssue
                     .ReferNumber = _CancelObject.ReferNumber
                     .ItemCode = _CancelObject.ItemCode
                     .LocationCode = _CancelObject.LocationCode
-                    .OperationCode = "600"
+                    .OperationCode = g_operation_return
                     .Refer1 = ""
                     .Refer2 = ""
                     .Refer3 = ""

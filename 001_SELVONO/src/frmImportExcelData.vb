@@ -13,7 +13,7 @@ Public Class frmImportExcelData
     ''' The trial check runs before any setup, so an over-limit install closes without building the
     ''' grid or checking rights.
     ''' </summary>
-    Private Sub FrmImportDataFromWEB_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmImportExcelData_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Cursor.Current = Cursors.WaitCursor
             If modUtils.checkOverTrialLimit() Then
@@ -85,7 +85,6 @@ Public Class frmImportExcelData
             fileToOpen.Filter = "All Excel Files|*.xls;*.xlsx|All Files|*.*|Excel 97-2003 WorkBook|*.xls|Excel WorkBook|*.xlsx"
             If (fileToOpen.ShowDialog(Me) = DialogResult.OK) Then
                 Cursor.Current = Cursors.WaitCursor
-                Dim msg As String = fileToOpen.FileName
                 Try
                     ' The stream is opened only to prove the file can be read and is closed in
                     ' Finally. Excel opens the path again on its own in PreviewMultipleSheet.
@@ -119,8 +118,6 @@ Public Class frmImportExcelData
     Private Sub PreviewMultipleSheet(ByVal pExcelPath As String)
         Dim xlApp As Excel.Application = Nothing          ''create instance of Excel.Application
         Dim xlWB As Excel.Workbook = Nothing
-        Dim xlSheet As Excel.Worksheet = Nothing
-        Dim bvisible As Boolean = False
         Try
             xlApp = New Excel.ApplicationClass()
             xlWB = xlApp.Workbooks.Open(pExcelPath)
@@ -157,7 +154,7 @@ Public Class frmImportExcelData
             ' Every SaveChanges in SaveData writes at once. An exception on a later row leaves
             ' earlier groups, units, items and receipts already stored. The message below is not
             ' reached in that case.
-            Dim s As Boolean = SaveData()
+            SaveData()
             MessageBox.Show("บันทึกข้อมูลเรียบร้อย", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
             init()
         Catch ex As Exception
@@ -349,7 +346,7 @@ Public Class frmImportExcelData
                 .ReferNumber = strRef
                 .ItemCode = pItemCode
                 .ActualQty = pReceivedQty
-                .OperationCode = "100"
+                .OperationCode = g_operation_receive_fromConsignor
                 .LocationCode = pLocationCode
                 .Remark = ""
                 .ActualBy = modUtils.SELRETORCurrentUser.UserCode
@@ -363,9 +360,7 @@ Public Class frmImportExcelData
             m_context.tbl_trx_Receive.Add(newMovementItem)
             m_context.SaveChanges()
 
-            ' Read after SaveChanges, so the history row takes ReceiveRunning and the other values
-            ' as the receipt was stored.
-            Dim lastReceive As tbl_trx_Receive = newMovementItem
+            ' SaveChanges has filled in newMovementItem.ReceiveRunning, which the history row takes below.
 
 
             '-------------------------------------------------------------Adjust Inventory
@@ -405,11 +400,11 @@ Public Class frmImportExcelData
 
             With newTransactionHistory
                 .WhouseCode = modUtils.g_current_warehouse.WhouseCode
-                .DocumentRunning = lastReceive.ReceiveRunning
-                .ReferNumber = lastReceive.ReferNumber
-                .ItemCode = lastReceive.ItemCode
-                .LocationCode = lastReceive.LocationCode
-                .OperationCode = lastReceive.OperationCode
+                .DocumentRunning = newMovementItem.ReceiveRunning
+                .ReferNumber = newMovementItem.ReferNumber
+                .ItemCode = newMovementItem.ItemCode
+                .LocationCode = newMovementItem.LocationCode
+                .OperationCode = newMovementItem.OperationCode
                 .Refer1 = ""
                 .Refer2 = ""
                 .Refer3 = ""
@@ -461,12 +456,10 @@ Public Class frmImportExcelData
             End If
 
             Dim itemcode As String = ""
-            Dim itemname As String = ""
             Dim rowIndex As Integer = 0
             For Each row As Telerik.WinControls.UI.GridViewRowInfo In rgvDataImport.Rows
                 rowIndex = row.Index + 1
                 itemcode = row.Cells("ItemCode").Value
-                itemname = row.Cells("ItemDescription1").Value
 
                 If itemcode Is Nothing OrElse itemcode = "" Then
                     MessageBox.Show("ไม่พบข้อมูลของ รหัสสินค้า ในแถวที่ " & rowIndex.ToString, "ตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
@@ -488,7 +481,6 @@ Public Class frmImportExcelData
         Dim xlApp As Excel.Application = Nothing          ''create instance of Excel.Application
         Dim xlWB As Excel.Workbook = Nothing
         Dim xlSheet As Excel.Worksheet = Nothing
-        Dim bvisible As Boolean = False
         Try
             'bind datadrid
             xlApp = New Excel.ApplicationClass()

@@ -12,9 +12,9 @@ Partial Public Class frmLineNotifySetting
 #Region "CheckPermission"
     Private Sub checkPermission()
         Try
-            ' Users in group "01" skip every check below, so the modify panel keeps the visibility
+            ' Users in the admin group skip every check below, so the modify panel keeps the visibility
             ' set in the designer.
-            If SELRETORCurrentUser.UserGroup.ToUpper.Trim = "01" Then
+            If SELRETORCurrentUser.UserGroup.ToUpper.Trim = g_usergroup_admin Then
                 Exit Sub
             End If
 
@@ -120,7 +120,6 @@ Partial Public Class frmLineNotifySetting
         Me.Cursor = Cursors.Default
         Try
 
-            Dim _now As Date = Now()
 
             If ValidateDataSave() Then
                 Exit Sub
@@ -204,7 +203,7 @@ Partial Public Class frmLineNotifySetting
         Try
             Cursor.Current = Cursors.Default
             ' Sends the text box content as typed, so a token can be tested before it is saved.
-            Dim _result As Boolean = PushLINENofity.pushNotify(Me.txtLINEToken.Text, "ข้อความทดสอบจากโปรแกรม" & vbNewLine & "S-Stock Compact")
+            PushLINENofity.pushNotify(Me.txtLINEToken.Text, "ข้อความทดสอบจากโปรแกรม" & vbNewLine & "S-Stock Compact")
             MessageBox.Show("ส่งข้อความเรียบร้อย", "สำเร็จ", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)

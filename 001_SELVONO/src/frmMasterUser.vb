@@ -2,7 +2,6 @@ Imports System.Data.Entity
 Imports System.Drawing
 Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared
-Imports SELVONO.ExcelUtils
 
 Imports Telerik.WinControls.UI
 Imports Telerik.WinControls.UI.Export
@@ -13,7 +12,6 @@ Public Class frmMasterUser
     Private bitmaps As New List(Of Bitmap)()
 
     Private Sub checkPermission()
-        Dim findFunc As Boolean = False
         Try
             'ให้ admin ใช้งานได้ทุกฟังชั่น
             If SELRETORCurrentUser.UserGroup.ToUpper.Trim = g_usergroup_admin Then
@@ -88,7 +86,6 @@ Public Class frmMasterUser
             frm.FormCaption = "Search User"
             frm.StartPosition = FormStartPosition.CenterScreen
             If frm.ShowDialog() = DialogResult.OK Then
-                Dim index As Integer = 0
                 Dim obj As Object = frm.ObjectSelected
                 If obj Is Nothing Then Exit Sub
                 BindingData(obj.UserCode)
@@ -130,7 +127,6 @@ Public Class frmMasterUser
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveUser.Click
         Cursor = Cursors.Default
         Try
-            Dim dtNow As DateTime = Now
             Dim isInsert As Boolean
 
             'Validate data
@@ -235,7 +231,6 @@ Public Class frmMasterUser
             frm.FormCaption = "Search User Group"
             frm.StartPosition = FormStartPosition.CenterScreen
             If frm.ShowDialog() = DialogResult.OK Then
-                Dim index As Integer = 0
                 Dim obj As Object = frm.ObjectSelected
                 If obj Is Nothing Then Exit Sub
 

@@ -142,7 +142,6 @@ Public Class frmMasterUserPermission
             fs.StartPosition = FormStartPosition.CenterScreen
 
             If fs.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Dim r As Integer = 0
                 Dim ele = fs.ObjectSelected
 
                 If ele Is Nothing Then

@@ -38,8 +38,7 @@ Public Class frmPreviewBarcodeAll
             ' ItemProducts must be set before the form loads. If it is Nothing, this loop throws
             ' and Load shows the error.
             For Each item In _ItemProducts
-                Dim d = lst.fillData(item)
-                datalst.Add(d)
+                datalst.Add(lst.fillData(item))
             Next
 
             ' Both reports are bound to the same list, so the two previews always show the same
@@ -186,7 +185,6 @@ Public Class frmPreviewBarcodeAll
 
             Cursor.Current = Cursors.WaitCursor
 
-            Dim i As Integer = 0
 
 
             ' This grid is never shown. It only serves as the source for the Excel export.
@@ -196,7 +194,7 @@ Public Class frmPreviewBarcodeAll
             dataGrid.Columns.Add(New GridViewTextBoxColumn() With {.Name = "ItemDescription1", .HeaderText = "ชื่อสินค้า", .Width = 200})
             dataGrid.Columns.Add(New GridViewTextBoxColumn() With {.Name = "ItemDescription2", .HeaderText = "รายละเอียด", .Width = 180})
             dataGrid.Columns.Add(New GridViewTextBoxColumn() With {.Name = "ItemGroupName", .HeaderText = "กลุ่มสินค้า", .Width = 100})
-            dataGrid.Columns.Add(New GridViewTextBoxColumn() With {.Name = "PriceUnit", .HeaderText = "ราคา", .Width = 100, .ExcelExportType = CType(3, Export.DisplayFormatType)})
+            dataGrid.Columns.Add(New GridViewTextBoxColumn() With {.Name = "PriceUnit", .HeaderText = "ราคา", .Width = 100, .ExcelExportType = Export.DisplayFormatType.Fixed})
 
             For Each item In _ItemProducts
                 Dim row As GridViewRowInfo = dataGrid.Rows.AddNew()

@@ -29,8 +29,7 @@ Public Class frmPreviewBarcode_3C
             ' and Load shows the message.
             For Each pt As tbl_mas_items In _ItemProducts
 
-                Dim data = _Report_BarcodeLabel_Data.fillData(pt)
-                listData.Add(data)
+                listData.Add(_Report_BarcodeLabel_Data.fillData(pt))
 
             Next
 

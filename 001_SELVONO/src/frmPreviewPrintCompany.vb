@@ -52,9 +52,8 @@ Public Class frmPreviewPrintCompany
                 .Mobile = _objCompany.Telephone
                 .Contact = _objCompany.CompanyContact
 
-                Dim bw = (New RenderBarcode())
                 ' The QR code encodes the contact text.
-                .QRCodeWebSite = bw.generateQRCode(_objCompany.CompanyContact)
+                .QRCodeWebSite = New RenderBarcode().generateQRCode(_objCompany.CompanyContact)
 
             End With
 

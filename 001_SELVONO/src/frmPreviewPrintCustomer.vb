@@ -82,7 +82,6 @@ Public Class frmPreviewPrintCustomer
                     .CompanyMobile = objCompany.Telephone
                     .CompanyContact = objCompany.CompanyContact
 
-                    Dim ojbGen2 As New RenderBarcode()
                     .CompanyQRCodeWebSite = objGen.generateQRCode(objCompany.CompanyContact)
                 End With
 
