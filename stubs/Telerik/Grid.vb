@@ -46,11 +46,6 @@ Namespace Global.Telerik.WinControls.UI
         Public Property TextAlignment As ContentAlignment = ContentAlignment.MiddleLeft
         ' Filtering here is by the filter row; there is no expression editor.
         Public Property EnableExpressionEditor As Boolean = True
-        Friend ReadOnly Property Index As Integer
-            Get
-                Return If(Template Is Nothing, -1, Template.Columns.IndexOf(CType(Me, GridViewDataColumn)))
-            End Get
-        End Property
         Friend ReadOnly Property PinnedLeft As Boolean
             Get
                 Return (IsPinned OrElse PinPosition <> PinnedColumnPosition.None) AndAlso PinPosition <> PinnedColumnPosition.Right

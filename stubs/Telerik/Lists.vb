@@ -365,13 +365,12 @@ Namespace Global.Telerik.WinControls.UI
             MyBase.OnClick(e)
             Dim menu As New ContextMenuStrip()
             For Each it In Items
-                Dim src = it
                 Dim mi As New ToolStripMenuItem(it.Text) With {.Enabled = it.Enabled}
                 If TypeOf it Is RadButtonItem Then
                     mi.Image = CType(it, RadButtonItem).Image
                     mi.TextImageRelation = CType(it, RadButtonItem).TextImageRelation
                 End If
-                AddHandler mi.Click, Sub(s, a) src.PerformClick()
+                AddHandler mi.Click, Sub(s, a) it.PerformClick()
                 menu.Items.Add(mi)
             Next
             AddHandler menu.Closed, Sub(s, a) BeginInvoke(New MethodInvoker(AddressOf menu.Dispose))
