@@ -156,15 +156,7 @@ Public Class BarcodeTests
 
     ''' <summary>Mono's save dialog (CommonDialog+DialogForm): the file name replaces the offered one, then Save.</summary>
     Private Shared Sub SaveAs(dialog As Form, file As String)
-        Dim all = New List(Of Control)
-        Dim walk As Action(Of Control) = Sub(c)
-                                             all.Add(c)
-                                             For Each k As Control In c.Controls
-                                                 walk(k)
-                                             Next
-                                         End Sub
-        walk(dialog)
-        all.OfType(Of ComboBox).First(Function(c) c.Text.StartsWith("ข้อมูลพิมพ์บาร์โค้ด ")).Text = file
-        all.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Save").PerformClick()
+        Descendants(dialog).OfType(Of ComboBox).First(Function(c) c.Text.StartsWith("ข้อมูลพิมพ์บาร์โค้ด ")).Text = file
+        Descendants(dialog).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Save").PerformClick()
     End Sub
 End Class

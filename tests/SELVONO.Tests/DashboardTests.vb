@@ -48,7 +48,7 @@ Public Class DashboardTests
     End Function
 
     Private Shared Sub AddIssue(db As DataEntities, whouse As String, doc As String, code As String, qty As Decimal, discItem As Decimal, discDoc As Decimal, day As Date, active As Boolean)
-        db.tbl_trx_Issue.Add(New tbl_trx_Issue With {.WhouseCode = whouse, .ReferNumber = doc, .ItemCode = code, .LocationCode = "MAIN", .OperationCode = "200",
+        db.tbl_trx_Issue.Add(New tbl_trx_Issue With {.WhouseCode = whouse, .ReferNumber = doc, .ItemCode = code, .LocationCode = "MAIN", .OperationCode = g_operation_issue_toCustomer,
             .ActualQty = qty, .DiscountByItem = discItem, .DiscountByDoc = discDoc, .ActualDate = day, .IsActive = active})
     End Sub
 

@@ -57,12 +57,6 @@ Public Class ImportExcelTests
         Return dir & ".xlsx"
     End Function
 
-    Private Function OpenImport() As frmImportExcelData
-        MOD_MDI_ACTIVE.RadListControlTask.SelectedIndex = 4
-        Assert.True(WaitUntil(Function() Application.OpenForms.OfType(Of frmImportExcelData).Any), "task 4 opened nothing")
-        Return Application.OpenForms.OfType(Of frmImportExcelData).First
-    End Function
-
     ''' <summary>Browse (past its file dialog) and Preview: the sheet list, then the chosen sheet read into the grid.</summary>
     Private Function Preview(frm As frmImportExcelData, file As String) As List(Of String)
         frm.lblFilePath.Text = file
@@ -72,7 +66,7 @@ Public Class ImportExcelTests
     End Function
 
     Private Function Import(file As String) As List(Of String)
-        Dim frm = OpenImport()
+        Dim frm = OpenTask(Of frmImportExcelData)(4)
         Preview(frm, file)
         Return Answering(Sub() frm.btnVerifyAndSave.PerformClick(), "Yes")
     End Function
@@ -131,7 +125,7 @@ Public Class ImportExcelTests
 
     <Fact>
     Public Sub ReadingStopsAtTheFirstEmptyCode()
-        Dim frm = OpenImport()
+        Dim frm = OpenTask(Of frmImportExcelData)(4)
         Dim boxes = Preview(frm, Workbook(Row("R1", "99", "EA", 1), Row("R2", "99", "EA", 1), Row(Nothing, "99", "EA", 1), Row("R4", "99", "EA", 1)))
         Assert.Contains(boxes, Function(b) b.Contains("อ่านข้อมูลเรียบร้อย"))
         Assert.Equal({"R1", "R2"}, frm.rgvDataImport.Rows.Select(Function(r) CStr(r.Cells("Itemcode").Value)))

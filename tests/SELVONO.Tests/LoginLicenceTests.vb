@@ -15,12 +15,7 @@ Public Class LoginLicenceTests
     End Sub
 
     Private Function LogIn() As MDI_WMS
-        Dim frm As New frmLogin
-        frm.Show()
-        Assert.True(WaitUntil(Function() frm.btnLogon.Enabled), "the login never connected")
-        frm.txtuser.Text = "admin"
-        frm.txtpassword.Text = "admin"
-        Answering(Sub() frm.btnLogon.PerformClick())
+        LoginAs("admin", "admin")
         Return Application.OpenForms.OfType(Of MDI_WMS).Single
     End Function
 

@@ -1,6 +1,6 @@
 Imports System.Drawing
 
-''' <summary>The master screens of issue 6, each opened from the main window's lists after a login.</summary>
+''' <summary>The master screens, each opened from the main window's lists after a login.</summary>
 Public Class MasterDataTests
     Implements IDisposable
 
@@ -13,7 +13,7 @@ Public Class MasterDataTests
         CloseAllForms()
     End Sub
 
-    Private Function LoginAs(user As String, password As String) As MDI_WMS
+    Private Function LoginToMain(user As String, password As String) As MDI_WMS
         Dim frm = Application.OpenForms.OfType(Of frmLogin).FirstOrDefault
         If frm Is Nothing Then frm = New frmLogin
         frm.Show()
@@ -35,19 +35,12 @@ Public Class MasterDataTests
     ' row (or cancels when pick is False); returns the rows the filter left.
     Private Function Searching(action As Action, filter As String, Optional pick As Boolean = True) As Integer
         Dim rows = -1
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick,
-            Sub()
-                Dim d = Application.OpenForms.OfType(Of frmSearchData).FirstOrDefault(Function(f) f.Visible)
-                If d Is Nothing Then Return
-                timer.Stop()
+        OnDialog(Of frmSearchData)(action,
+            Sub(d)
                 d.txtSearch.Text = filter
                 rows = d.rgvData.RowCount
                 If pick Then d.btnSelect.PerformClick() Else d.btnCancel.PerformClick()
-            End Sub
-        timer.Start()
-        action()
-        timer.Dispose()
+            End Sub)
         Return rows
     End Function
 
@@ -57,7 +50,7 @@ Public Class MasterDataTests
 
     <Fact>
     Public Sub SearchDialogFiltersPicksAndCancels()
-        Dim frm = Open(Of frmMasterUnit)(LoginAs("admin", "admin").RadListControlMaster, 5)
+        Dim frm = Open(Of frmMasterUnit)(LoginToMain("admin", "admin").RadListControlMaster, 5)
         Assert.Equal(1, Searching(Sub() frm.btnBrowseSaleCD.PerformClick(), "bo"))
         Assert.Equal("BOX", frm.txtUnitCode.Text)
         Assert.IsType(Of tbl_mas_Units)(frm.txtUnitCode.Tag)
@@ -69,7 +62,7 @@ Public Class MasterDataTests
 
     <Fact>
     Public Sub UnitSavesNewAndEditedAndRefusesEmptyOrDuplicateCodes()
-        Dim frm = Open(Of frmMasterUnit)(LoginAs("admin", "admin").RadListControlMaster, 5)
+        Dim frm = Open(Of frmMasterUnit)(LoginToMain("admin", "admin").RadListControlMaster, 5)
         frm.txtUnitCode.Text = "PCS"
         frm.txtUnitName.Text = "Piece"
         Assert.Contains(Saving(frm.btnSaveOrder), Function(b) b.Contains("PCS  has been saved"))
@@ -90,7 +83,7 @@ Public Class MasterDataTests
 
     <Fact>
     Public Sub ItemGroupSavesAndRefusesEmptyNameOrDuplicateCode()
-        Dim frm = Open(Of frmMasterItemGroup)(LoginAs("admin", "admin").RadListControlMaster, 4)
+        Dim frm = Open(Of frmMasterItemGroup)(LoginToMain("admin", "admin").RadListControlMaster, 4)
         frm.txtCode.Text = "01"
         frm.txtName.Text = "Drinks"
         Assert.Contains(Saving(frm.btnSaveOrder), Function(b) b.Contains("01  has been saved"))
@@ -112,7 +105,7 @@ Public Class MasterDataTests
 
     <Fact>
     Public Sub LocationSavesNewDefaultAndRefusesEmptyOrDuplicateCode()
-        Dim frm = Open(Of frmMasterLocation)(LoginAs("admin", "admin").RadListControlMaster, 2)
+        Dim frm = Open(Of frmMasterLocation)(LoginToMain("admin", "admin").RadListControlMaster, 2)
         frm.txtLocationCode.Text = "A01"
         frm.txtLocationName.Text = "Shelf A"
         frm.chkDefaultLocation.Checked = True
@@ -131,7 +124,7 @@ Public Class MasterDataTests
 
     <Fact>
     Public Sub WarehouseRenamesAndKeepsOneActive()
-        Dim frm = Open(Of frmMasterWarehouse)(LoginAs("admin", "admin").RadListControlMaster, 1)
+        Dim frm = Open(Of frmMasterWarehouse)(LoginToMain("admin", "admin").RadListControlMaster, 1)
         Assert.Equal("WH01", frm.txtWarehouseCode.Text)
         frm.txtWarehouseName.Text = ""
         Assert.Contains(Saving(frm.btnSaveOrder), Function(b) b.Contains("ไม่พบข้อมูล Name"))
@@ -154,7 +147,7 @@ Public Class MasterDataTests
 
     <Fact>
     Public Sub CompanySavesLogoRotatedThenClearedAndPreviewsItsCard()
-        Dim frm = Open(Of frmMasterCompany)(LoginAs("admin", "admin").RadListControlMaster, 0)
+        Dim frm = Open(Of frmMasterCompany)(LoginToMain("admin", "admin").RadListControlMaster, 0)
         frm.txtCompanyName.Text = ""
         Assert.Contains(Saving(frm.btnSaveUser), Function(b) b.Contains("ไม่พบข้อมูล ชื่อบริษัท/ร้าน"))
         frm.txtCompanyName.Text = "Shop One"
@@ -172,14 +165,11 @@ Public Class MasterDataTests
         Assert.Equal(Color.Red.ToArgb, saved.GetPixel(0, 39).ToArgb)
 
         Dim preview As frmPreviewPrintCompany = Nothing
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   preview = Application.OpenForms.OfType(Of frmPreviewPrintCompany).FirstOrDefault(Function(f) f.Visible)
-                                   If preview IsNot Nothing Then timer.Stop() : preview.Close()
-                               End Sub
-        timer.Start()
-        Assert.Empty(Answering(Sub() frm.btnPrintCustomer.PerformClick()))
-        timer.Dispose()
+        OnDialog(Of frmPreviewPrintCompany)(Sub() Assert.Empty(Answering(Sub() frm.btnPrintCustomer.PerformClick())),
+                                            Sub(f)
+                                                preview = f
+                                                f.Close()
+                                            End Sub)
         Assert.IsType(Of rptCompany)(preview.CrystalReportViewer1.ReportSource)
         Dim card = CType(GetType(CrystalDecisions.CrystalReports.Engine.ReportDocument).GetProperty("DataSource", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
             GetValue(preview.CrystalReportViewer1.ReportSource), List(Of rptCompanyData)).Single
@@ -192,7 +182,7 @@ Public Class MasterDataTests
 
     <Fact>
     Public Sub UserIsCreatedWithAGroupPickedAndRefusedWithout()
-        Dim frm = Open(Of frmMasterUser)(LoginAs("admin", "admin").RadListControlOption, 1)
+        Dim frm = Open(Of frmMasterUser)(LoginToMain("admin", "admin").RadListControlOption, 1)
         frm.txtUserCode.Text = "clerk"
         frm.txtPassword.Text = "pw"
         frm.txtFirstName.Text = "Somsri"
@@ -225,7 +215,7 @@ Public Class MasterDataTests
         Dim db As New DataEntities
         db.tbl_mas_Users.Add(New tbl_mas_Users With {.UserCode = "clerk", .Password = "pw", .FirstName = "Somsri", .LastName = "Jaidee", .UserGroup = "02", .IsActive = True})
         db.SaveChanges()
-        Dim main = LoginAs("admin", "admin")
+        Dim main = LoginToMain("admin", "admin")
         Dim frm = Open(Of frmMasterUserPermission)(main.RadListControlOption, 2)
         Searching(Sub() frm.btnBrowseProduct.PerformClick(), "clerk")
         Dim row = Function(id As String) frm.rgvDetails.Rows.First(Function(r) CStr(r.Cells("FunctionID").Value) = id)
@@ -244,7 +234,7 @@ Public Class MasterDataTests
         db.SaveChanges()
         main.btnLogout.PerformClick()
 
-        main = LoginAs("clerk", "pw")
+        main = LoginToMain("clerk", "pw")
         Assert.True(Open(Of frmMasterUnit)(main.RadListControlMaster, 5).RadPanelModify.Visible)
         Assert.False(Open(Of frmMasterItemGroup)(main.RadListControlMaster, 4).RadPanelModify.Visible)
         Dim boxes As New List(Of String)

@@ -152,12 +152,8 @@ Public Class OnlineUpdateTests
     ' SELVONO 1.0.0.0 in m_program: its Load reads these seven arguments from My.Application.CommandLineArgs,
     ' which a test cannot set, so they go into the fields Load fills and the rest of Load is done here.
     Private Sub OpenUpdater()
-        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        probe.Start()
-        Dim port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
-        probe.Stop()
-        Dim exe = Path.GetFullPath(Path.Combine(Path.GetDirectoryName(GetType(OnlineUpdateTests).Assembly.Location),
-                                                "..", "..", "..", "stubs", "OnlineUpdateServer", "bin", "SELVONO.OnlineUpdateServer.exe"))
+        Dim port = FreePort()
+        Dim exe = StandInExe("OnlineUpdateServer", "SELVONO.OnlineUpdateServer.exe")
         Dim psi As New ProcessStartInfo("mono", """" & exe & """ """ & Path.Combine(m_root, "release") & """ " & port) With {
             .UseShellExecute = False, .RedirectStandardOutput = True}
         psi.EnvironmentVariables.Remove("MONO_IOMAP")

@@ -124,10 +124,6 @@ Public Class OptionsTests
         Assert.Equal(File.ReadAllBytes(g_database_path), File.ReadAllBytes(copy))
     End Sub
 
-    Private Shared Function Descendants(c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Descendants(x)))
-    End Function
-
     <Fact>
     Public Sub DataResetAsksForTheTextAndThenForYes()
         SeedData()
@@ -225,10 +221,10 @@ Public Class OptionsTests
             db.tbl_mas_Customers.Add(New tbl_mas_Customers With {.CustomerCode = "C01", .CustomerName = "ลูกค้า"})
             db.tbl_mas_Supplier.Add(New tbl_mas_Supplier With {.SupplierCode = "S01", .SupplierName = "ผู้จำหน่าย"})
             db.tbl_trx_Inventory.Add(New tbl_trx_Inventory With {.WhouseCode = "WH01", .LocationCode = "SHELF", .ItemCode = "I01", .OnhandQty = 5})
-            db.tbl_trx_Receive.Add(New tbl_trx_Receive With {.WhouseCode = "WH01", .ItemCode = "I01", .LocationCode = "SHELF", .OperationCode = "100", .ActualQty = 8})
-            db.tbl_trx_Issue.Add(New tbl_trx_Issue With {.WhouseCode = "WH01", .ItemCode = "I01", .LocationCode = "SHELF", .OperationCode = "200", .ActualQty = 2})
-            db.tbl_trx_Adjustment.Add(New tbl_trx_Adjustment With {.WhouseCode = "WH01", .ItemCode = "I01", .LocationCode = "SHELF", .OperationCode = "500"})
-            db.tbl_trx_TransactionHistory.Add(New tbl_trx_TransactionHistory With {.WhouseCode = "WH01", .ItemCode = "I01", .OperationCode = "100"})
+            db.tbl_trx_Receive.Add(New tbl_trx_Receive With {.WhouseCode = "WH01", .ItemCode = "I01", .LocationCode = "SHELF", .OperationCode = g_operation_receive_fromConsignor, .ActualQty = 8})
+            db.tbl_trx_Issue.Add(New tbl_trx_Issue With {.WhouseCode = "WH01", .ItemCode = "I01", .LocationCode = "SHELF", .OperationCode = g_operation_issue_toCustomer, .ActualQty = 2})
+            db.tbl_trx_Adjustment.Add(New tbl_trx_Adjustment With {.WhouseCode = "WH01", .ItemCode = "I01", .LocationCode = "SHELF", .OperationCode = g_operation_adjustment})
+            db.tbl_trx_TransactionHistory.Add(New tbl_trx_TransactionHistory With {.WhouseCode = "WH01", .ItemCode = "I01", .OperationCode = g_operation_receive_fromConsignor})
             db.SaveChanges()
         End Using
     End Sub
@@ -264,12 +260,8 @@ Public Class OptionsTests
 
     ' The stand-in on a free loopback port, and the LineNotifyURL setting pointed at it.
     Private Sub StartLineServer(token As String)
-        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        probe.Start()
-        Dim port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
-        probe.Stop()
-        Dim exe = Path.GetFullPath(Path.Combine(Path.GetDirectoryName(GetType(OptionsTests).Assembly.Location),
-                                                "..", "..", "..", "stubs", "LineNotifyServer", "bin", "SELVONO.LineNotifyServer.exe"))
+        Dim port = FreePort()
+        Dim exe = StandInExe("LineNotifyServer", "SELVONO.LineNotifyServer.exe")
         m_lineServer = Process.Start(New ProcessStartInfo("mono", """" & exe & """ " & port & " " & token) With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8})
         AddHandler m_lineServer.OutputDataReceived, Sub(s, e)

@@ -111,6 +111,26 @@ Public Module TestSupport
         End Try
     End Sub
 
+    ''' <summary>A loopback port free at this moment, for a stand-in server.</summary>
+    Public Function FreePort() As Integer
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        Return port
+    End Function
+
+    ''' <summary>The built exe of the stand-in in stubs/folder.</summary>
+    Public Function StandInExe(folder As String, exe As String) As String
+        Return Path.GetFullPath(Path.Combine(Path.GetDirectoryName(GetType(TestSupport).Assembly.Location),
+                                             "..", "..", "..", "stubs", folder, "bin", exe))
+    End Function
+
+    ''' <summary>Every control inside c, at any depth.</summary>
+    Public Function Descendants(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Descendants(x)))
+    End Function
+
     Private Function MessageOf(box As Form) As String
         Dim field = box.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         If field IsNot Nothing Then Return CStr(field.GetValue(box))
