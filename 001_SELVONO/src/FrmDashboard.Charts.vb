@@ -1,10 +1,8 @@
 Imports Telerik.WinControls.Data
-Imports Telerik.WinControls.Chart
 Imports Telerik.WinControls.UI
 Imports System.Drawing.Drawing2D
 Imports System.Data.Entity.Core.Objects
 Partial Public Class FrmDashboard
-    Inherits Telerik.WinControls.UI.RadForm
 
     Function getPieDataBestSeller_Item() As List(Of KeyValuePair(Of Double, Object))
 
@@ -43,9 +41,6 @@ Partial Public Class FrmDashboard
             series.SmoothingMode = SmoothingMode.AntiAlias
             series.LabelFormat = "{0:#,##0}"
             series.ForeColor = Color.Black
-            For Each d In m_piedata_seller_itemgroup
-
-            Next
             series.DisplayMember = "Value"
             ' Slice sizes come from the quantity in Key. Labels come from the description in
             ' Value.
@@ -102,7 +97,7 @@ Partial Public Class FrmDashboard
 
     End Sub
 
-    Private Sub rgvReceive_Click(sender As Object, e As EventArgs) Handles rgvMinimum.Click
+    Private Sub rgvMinimum_Click(sender As Object, e As EventArgs) Handles rgvMinimum.Click
 
     End Sub
 
@@ -110,7 +105,7 @@ Partial Public Class FrmDashboard
 
     End Sub
 
-    Private Sub rgvReceive_ViewCellFormatting(sender As Object, e As CellFormattingEventArgs) Handles rgvMinimum.ViewCellFormatting
+    Private Sub rgvMinimum_ViewCellFormatting(sender As Object, e As CellFormattingEventArgs) Handles rgvMinimum.ViewCellFormatting
         Try
             If TypeOf e.CellElement Is GridRowHeaderCellElement Then
                 ' Rows with index -1 are skipped. Data rows show a 1-based number, for example 0

@@ -1,11 +1,10 @@
 Imports System.Data.Entity
 
 Partial Public Class frmMasterItem
-    Inherits Telerik.WinControls.UI.RadForm
 
     Private Sub btnSaveOrder_Click(sender As Object, e As EventArgs) Handles btnSaveOrder.Click
         Try
-            Dim ux As ResultReturn
+            Dim result As ResultReturn
             Cursor.Current = Cursors.WaitCursor
             If validateDataSaved() Then
                 Exit Sub
@@ -15,25 +14,25 @@ Partial Public Class frmMasterItem
                 Exit Sub
             End If
 
-            ux = saveSOData()
-            If ux.value Then
-                MessageBox.Show(ux.message, "เรียบร้อย", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
-                ' _isOpenAsDialog is nullable, and Nothing behaves as False here, so the form
+            result = saveSOData()
+            If result.value Then
+                MessageBox.Show(result.message, "เรียบร้อย", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+                ' isOpenAsDialog is nullable, and Nothing behaves as False here, so the form
                 ' reloads the item instead of closing.
-                If _isOpenAsDialog Then
-                    _return_Item = ux.Object1Return
+                If isOpenAsDialog Then
+                    _return_Item = result.Object1Return
                     DialogResult = Windows.Forms.DialogResult.OK
                 Else
                     ' A fresh context makes the reload read the stored row rather than the tracked
                     ' entity, and later saves on this form use this new context.
                     m_context = New DataEntities
-                    Dim data = From element In m_context.tbl_mas_items Where element.ItemCode = ux.Refer1Return
+                    Dim data = From element In m_context.tbl_mas_items Where element.ItemCode = result.Refer1Return
                     Dim ds = data.FirstOrDefault()
                     BindingData(ds)
                 End If
 
             Else
-                MessageBox.Show(ux.message, "ตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+                MessageBox.Show(result.message, "ตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                 Exit Sub
             End If
 
@@ -140,9 +139,7 @@ Partial Public Class frmMasterItem
                     .MinStock = spMinStock.Value
                     .MaxStock = spMaxStock.Value
                     .IsAlert = switchIsAlert.Value
-                    .IsActive = chkActive.Checked
                     .Remark = txtReamark.Text.Trim()
-                    .IsActive = chkActive.Checked
                     .CreateDate = tnow
                     .CreateBy = SELRETORCurrentUser.UserCode
                     .LastUpdateDate = tnow
@@ -183,9 +180,7 @@ Partial Public Class frmMasterItem
                     .MinStock = spMinStock.Value
                     .MaxStock = spMaxStock.Value
                     .IsAlert = switchIsAlert.Value
-                    .IsActive = chkActive.Checked
                     .Remark = txtReamark.Text.Trim()
-                    .IsActive = chkActive.Checked
                     .LastUpdateDate = tnow
                     .LastUpdateBy = SELRETORCurrentUser.UserCode
                 End With
@@ -218,7 +213,7 @@ Partial Public Class frmMasterItem
             ' This is read before the receipt and the inventory change, so the history row records
             ' the on-hand quantity from before this receipt.
             Dim lastOnhand = getLastStockOnhand(m_context, g_current_warehouse.WhouseCode, itemCode)
-            Dim referNumber = "REC" & pAcutalDate.ToString("yyyyMMddHHmmss")
+            Dim referNumber = g_prefix_receive & pAcutalDate.ToString("yyyyMMddHHmmss")
 
             Dim rec As New tbl_trx_Receive
             With rec
@@ -226,7 +221,7 @@ Partial Public Class frmMasterItem
                 .ReferNumber = referNumber
                 .ItemCode = itemCode
                 .ActualQty = pReceivedQty
-                .OperationCode = "100"
+                .OperationCode = g_operation_receive_fromConsignor
                 .LocationCode = locationCode
                 .Remark = ""
                 .ActualBy = SELRETORCurrentUser.UserCode

@@ -7,7 +7,6 @@ Imports Telerik.WinControls.UI.Docking
 
 
 Partial Public Class FrmDashboard
-    Inherits Telerik.WinControls.UI.RadForm
 
 #Region "Property"
 #End Region

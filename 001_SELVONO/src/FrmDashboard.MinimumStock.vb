@@ -4,7 +4,6 @@ Imports Telerik.WinControls.UI.Export
 Imports Telerik.WinControls.Data
 
 Partial Public Class FrmDashboard
-    Inherits RadForm
 
 
 #Region "ITEM LISTOF WARNING TO MINIMUM"
@@ -14,13 +13,12 @@ Partial Public Class FrmDashboard
     ''' </summary>
     Private Sub get_item_minimum()
         Try
-            Dim ds = m_inventories
             ' The thresholds are checked after grouping, so they apply to the item's total, not to
             ' single records. For example, records of 3 and 2 with MinStock 10 give Quantity 5 and
             ' are listed. A total of 0 or less, or a MinStock of 0, is never listed. Items with no
             ' inventory records never appear. The item fields are also grouping keys, so each row
             ' carries them alongside the sum.
-            m_list_minimun = (From elm In ds
+            m_list_minimun = (From elm In m_inventories
                               Let _itm = elm.tbl_mas_items
                               Where _itm.IsAlert = True
                               Group By ItemCode = elm.ItemCode,

@@ -1,7 +1,6 @@
 Imports Telerik.WinControls.UI
 
 Partial Public Class frmMasterItem
-    Inherits Telerik.WinControls.UI.RadForm
 
     ''' <summary>
     ''' The item to open the form on, set by a caller before showing it (FrmDashboard opens the

@@ -10,7 +10,6 @@ Imports System.IO
 Imports Telerik.WinControls.UI.Localization
 Imports System.Data.SqlClient
 Partial Public Class frmMasterItem
-    Inherits Telerik.WinControls.UI.RadForm
 
     Public Property isOpenAsDialog As Boolean?
 
@@ -41,7 +40,6 @@ Partial Public Class frmMasterItem
                 ' The cursor is set again after the modal dialog closes, since it reverts to
                 ' default while the dialog processes messages.
                 Cursor.Current = Cursors.WaitCursor
-                Dim tempIndex As Integer = 0
                 Dim row = d.ObjectSelected
                 ' A confirmed dialog with no selection clears the item code. The group text and
                 ' Tag keep their previous values.
@@ -123,7 +121,6 @@ Partial Public Class frmMasterItem
             d.StartPosition = FormStartPosition.CenterScreen
             If d.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Cursor.Current = Cursors.WaitCursor
-                Dim tempIndex As Integer = 0
                 Dim row = d.ObjectSelected
                 If Not row Is Nothing Then
                     txtDefaultLocation.Tag = row
@@ -171,7 +168,6 @@ Partial Public Class frmMasterItem
             MyOF.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
             MyOF.Filter = "All Files (*.*)|*.*"
             If MyOF.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                Dim FilePath As String = MyOF.FileName
                 Try
                     imageStream = MyOF.OpenFile()
                     If Not imageStream Is Nothing Then
@@ -186,7 +182,6 @@ Partial Public Class frmMasterItem
                             Exit Sub
                         End If
                         MyPhotoName = MyOF.FileName
-                        Dim pic As Byte()
                         pbPictureThumbnail.Image = GenerateThumbnail(MyPhotoName)
                         ' Tag holds the bytes of the generated thumbnail, not the original file.
                         ' Nothing in Tag means no picture is attached.
@@ -264,7 +259,7 @@ Partial Public Class frmMasterItem
         End Try
 
     End Sub
-    Private Sub spSaleValue_KeyPress(sender As Object, e As KeyPressEventArgs) Handles spUnitCost.KeyPress
+    Private Sub spUnitCost_KeyPress(sender As Object, e As KeyPressEventArgs) Handles spUnitCost.KeyPress
 
 
         Try

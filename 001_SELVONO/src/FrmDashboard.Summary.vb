@@ -1,6 +1,5 @@
 Imports System.Data.Entity.Core.Objects
 Partial Public Class FrmDashboard
-    Inherits Telerik.WinControls.UI.RadForm
 
 
     Private Sub load_list_received()
@@ -28,7 +27,7 @@ Partial Public Class FrmDashboard
     Private Sub sum_invent()
         Try
             ' Captured once so all three of today's queries compare against the same date.
-            Dim sa = Now
+            Dim timeNow = Now
             m_sum_invent_quantity = m_inventories.Select(Function(element) element.OnhandQty.Value).ToList.Sum
 
             m_sum_invent_saleValue = m_inventories.Select(Function(element) element.tbl_mas_items.PriceUnit.Value * element.OnhandQty.Value).ToList.Sum
@@ -36,13 +35,13 @@ Partial Public Class FrmDashboard
 
             Dim sumSale As Decimal = m_issues _
                .Where(Function(elemnt) _
-                      EntityFunctions.TruncateTime(elemnt.ActualDate.Value) = sa.Date _
+                      EntityFunctions.TruncateTime(elemnt.ActualDate.Value) = timeNow.Date _
                       And elemnt.IsActive = True) _
                .Select(Function(elemnt) elemnt.ActualQty.Value * elemnt.tbl_mas_items.PriceUnit.Value).ToList.Sum
 
             Dim sumByDisItem As Decimal = m_issues _
                .Where(Function(elemnt) _
-                      EntityFunctions.TruncateTime(elemnt.ActualDate.Value) = sa.Date _
+                      EntityFunctions.TruncateTime(elemnt.ActualDate.Value) = timeNow.Date _
                       And elemnt.IsActive = True) _
                .Select(Function(elemnt) elemnt.DiscountByItem.Value).ToList.Sum
 
@@ -50,7 +49,7 @@ Partial Public Class FrmDashboard
             ' rather than once per line: a three-line document carrying 10 on every line adds 10,
             ' not 30.
             Dim sumByDiscDoc As Nullable(Of Decimal) = (From elemnt In m_issues _
-               Where EntityFunctions.TruncateTime(elemnt.ActualDate.Value) = sa.Date _
+               Where EntityFunctions.TruncateTime(elemnt.ActualDate.Value) = timeNow.Date _
                      And elemnt.IsActive = True _
                Group By elemnt.ReferNumber, elemnt.DiscountByDoc Into Group _
                Select DiscountByDoc).ToList.Sum

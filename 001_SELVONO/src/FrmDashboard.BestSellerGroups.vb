@@ -4,7 +4,6 @@ Imports Telerik.WinControls.UI
 Imports Telerik.WinControls
 
 Partial Public Class FrmDashboard
-    Inherits Telerik.WinControls.UI.RadForm
 
 #Region "Data Getter for Graph"
 

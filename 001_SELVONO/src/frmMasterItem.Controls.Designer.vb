@@ -1,5 +1,4 @@
 Partial Class frmMasterItem
-    Inherits Telerik.WinControls.UI.RadForm
 
     Friend WithEvents RadSplitContainer1 As Telerik.WinControls.UI.RadSplitContainer
     Friend WithEvents SplitPanel1 As Telerik.WinControls.UI.SplitPanel

@@ -1,5 +1,4 @@
 Partial Public Class FrmDashboard
-    Inherits Telerik.WinControls.UI.RadForm
 
     ''' <summary>
     ''' Replaces m_list_maximum with the items flagged IsAlert whose summed on-hand quantity is

@@ -1,6 +1,5 @@
 Imports Telerik.WinControls.UI
 Partial Public Class frmMasterItem
-    Inherits Telerik.WinControls.UI.RadForm
 
     Private Sub btnBrowseColor_Click(sender As Object, e As EventArgs)
         Try
@@ -18,7 +17,6 @@ Partial Public Class frmMasterItem
             FormSearch.FormCaption = "ค้นหาสี"
             If FormSearch.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Cursor.Current = Cursors.WaitCursor
-                Dim pageIndex As Integer = 0
                 Dim _selected As Object = FormSearch.ObjectSelected
                 ' Confirming with no row selected clears the item code and its Tag, which also
                 ' blocks barcode printing until an item is loaded again.
@@ -26,8 +24,6 @@ Partial Public Class frmMasterItem
                     txtItemCode.Text = ""
                     txtItemCode.Tag = Nothing
                 Else
-                    Dim tb As tbl_mas_Color = DirectCast(_selected, tbl_mas_Color)
-                    Dim _ColorName As String = tb.ColorCode & "-" & tb.ColorName
                     generateProductCode()
                 End If
 

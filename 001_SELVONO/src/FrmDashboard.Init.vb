@@ -1,7 +1,6 @@
 Imports Telerik.WinControls.UI
 
 Partial Public Class FrmDashboard
-    Inherits Telerik.WinControls.UI.RadForm
 
     ' Empties the lists the routines fill (getLastTransaction_Date only appends) and makes new axes
     ' for the bar chart. The worker is made once and kept, so a refresh while it runs finds it busy.
