@@ -339,7 +339,7 @@ Public Class frmImportExcelData
 
 
             '-----------------------------------------------recive
-            Dim strRef As String = "REC" & pAcutalDate.ToString("yyyyMMddHHmmss")
+            Dim strRef As String = g_prefix_receive & pAcutalDate.ToString("yyyyMMddHHmmss")
             Dim newMovementItem As New tbl_trx_Receive
             With newMovementItem
                 .WhouseCode = modUtils.g_current_warehouse.WhouseCode

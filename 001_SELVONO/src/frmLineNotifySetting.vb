@@ -51,7 +51,7 @@ Partial Public Class frmLineNotifySetting
 #End Region
 
 
-    Private Sub frmMasterProduc_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmLineNotifySetting_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Call InitialControlData()
 

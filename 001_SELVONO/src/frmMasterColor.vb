@@ -141,18 +141,18 @@ Public Class frmMasterColor
                 Exit Sub
             End If
 
-            Dim vm As ResultReturn = saveSOData()
-            If vm.value Then
-                MessageBox.Show(vm.message, "เรียบร้อย", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            Dim result As ResultReturn = saveSOData()
+            If result.value Then
+                MessageBox.Show(result.message, "เรียบร้อย", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
                 If isOpenAsDialog Then
-                    returnCodeDialog = vm.Refer1Return
+                    returnCodeDialog = result.Refer1Return
                     Me.DialogResult = Windows.Forms.DialogResult.OK
                 Else
                     m_context = New DataEntities
-                    BindingData(m_context.tbl_mas_Color.Where(Function(element) element.ColorCode = vm.Refer1Return).FirstOrDefault)
+                    BindingData(m_context.tbl_mas_Color.Where(Function(element) element.ColorCode = result.Refer1Return).FirstOrDefault)
                 End If
             Else
-                MessageBox.Show(vm.message, "ตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+                MessageBox.Show(result.message, "ตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
@@ -175,8 +175,8 @@ Public Class frmMasterColor
                 Return True
             End If
             If Me.txtColorCode.Tag Is Nothing Then
-                Dim vn As String = Me.txtColorCode.Text.Trim
-                If m_context.tbl_mas_Color.Where(Function(element) element.ColorCode = vn).FirstOrDefault IsNot Nothing Then
+                Dim colorCode As String = Me.txtColorCode.Text.Trim
+                If m_context.tbl_mas_Color.Where(Function(element) element.ColorCode = colorCode).FirstOrDefault IsNot Nothing Then
                     MessageBox.Show("Code นี้มีอยู่ในระบบอยู่แล้ว", "ตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                     Return True
                 End If
@@ -187,13 +187,13 @@ Public Class frmMasterColor
     End Function
 
     Private Function saveSOData() As ResultReturn
-        Dim vm As New ResultReturn
+        Dim result As New ResultReturn
         Try
             Dim CurrentDate As Date = Now
-            Dim vn As String = Me.txtColorCode.Text.Trim
-            Dim objColor As tbl_mas_Color = m_context.tbl_mas_Color.Where(Function(element) element.ColorCode = vn).FirstOrDefault
+            Dim colorCode As String = Me.txtColorCode.Text.Trim
+            Dim objColor As tbl_mas_Color = m_context.tbl_mas_Color.Where(Function(element) element.ColorCode = colorCode).FirstOrDefault
             If objColor Is Nothing Then
-                objColor = New tbl_mas_Color With {.ColorCode = vn, .CreateDate = CurrentDate, .CreateBy = SELRETORCurrentUser.UserCode}
+                objColor = New tbl_mas_Color With {.ColorCode = colorCode, .CreateDate = CurrentDate, .CreateBy = SELRETORCurrentUser.UserCode}
                 m_context.tbl_mas_Color.Add(objColor)
             End If
             With objColor
@@ -205,14 +205,14 @@ Public Class frmMasterColor
             End With
             m_context.SaveChanges()
 
-            vm.message = "สี: " & objColor.ColorCode & "  has been saved."
-            vm.value = True
-            vm.Refer1Return = objColor.ColorCode
-            Return vm
+            result.message = "สี: " & objColor.ColorCode & "  has been saved."
+            result.value = True
+            result.Refer1Return = objColor.ColorCode
+            Return result
         Catch ex As Exception
-            vm.value = False
-            vm.message = ex.Message
-            Return vm
+            result.value = False
+            result.message = ex.Message
+            Return result
         End Try
     End Function
 

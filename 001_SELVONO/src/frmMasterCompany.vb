@@ -44,7 +44,7 @@ Public Class frmMasterCompany
             Throw ex
         End Try
     End Sub
-    Private Sub frmMasterProduc_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmMasterCompany_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             InitialControlData()
             BindingData()
@@ -152,7 +152,6 @@ Public Class frmMasterCompany
         Try
 
 
-            Dim _getDate = Now()
 
             If ValidateDataSave() = True Then
                 Exit Sub
@@ -334,7 +333,6 @@ Public Class frmMasterCompany
     Private Sub btnAddImage_Click(sender As Object, e As EventArgs) Handles btnAddImage.Click
         Dim myStream As Stream = Nothing
         Dim openFileDialog1 As New OpenFileDialog()
-        Dim btes() As Byte
         Try
 
 
@@ -343,7 +341,6 @@ Public Class frmMasterCompany
             openFileDialog1.Filter = "All Files (*.*)|*.*"
 
             If openFileDialog1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                Dim selectedPath As String = openFileDialog1.FileName
                 Try
                     myStream = openFileDialog1.OpenFile()
                     If (myStream IsNot Nothing) Then

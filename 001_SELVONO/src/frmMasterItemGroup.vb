@@ -76,7 +76,7 @@ Public Class frmMasterItemGroup
 
 #Region "Form Event"
 
-    Private Sub FrmMasterItem_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMasterItemGroup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Cursor.Current = Cursors.WaitCursor
             initialControl()
@@ -112,7 +112,7 @@ Public Class frmMasterItemGroup
         End Try
     End Sub
 
-    Private Sub btnBrowseThickness_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowseSaleCD.Click
+    Private Sub btnBrowseSaleCD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowseSaleCD.Click
         Try
             Cursor.Current = Cursors.WaitCursor
             Dim frmSearch As New frmSearchData
@@ -293,14 +293,14 @@ Public Class frmMasterItemGroup
 
             Dim dtDataSaved As tbl_mas_ItemGroup
             Dim dtDateNow = Now
-            Dim cResRemark As String = txtCode.Text.Trim
+            Dim groupCode As String = txtCode.Text.Trim
 
             ' This lookup uses the trimmed code text, as the duplicate check does.
-            dtDataSaved = m_context.tbl_mas_ItemGroup.Where(Function(element) element.ItemGroupCode = cResRemark).Select(Function(element) element).FirstOrDefault
+            dtDataSaved = m_context.tbl_mas_ItemGroup.Where(Function(element) element.ItemGroupCode = groupCode).Select(Function(element) element).FirstOrDefault
             If dtDataSaved Is Nothing Then
                 dtDataSaved = New tbl_mas_ItemGroup
                 With dtDataSaved
-                    .ItemGroupCode = cResRemark
+                    .ItemGroupCode = groupCode
                     .Desciption = txtName.Text.Trim
                     .Remark = txtReamark.Text.Trim
                     .IsActive = chkActive.Checked

@@ -49,7 +49,7 @@ Public Class frmMasterLocation
     End Sub
 #End Region
 
-    Private Sub FrmMasterItem_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frmMasterLocation_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
 
             Cursor.Current = Cursors.WaitCursor
@@ -58,7 +58,7 @@ Public Class frmMasterLocation
             lblCurrentWarehouse.Text = "(" & g_current_warehouse.WhouseCode & ") " & g_current_warehouse.WhouseName
 
             ' An unset value counts as not a dialog.
-            If _isOpenAsDialog.GetValueOrDefault(False) Then
+            If isOpenAsDialog.GetValueOrDefault(False) Then
                 btnBrowseLocation.Visible = False
             End If
 
@@ -122,10 +122,6 @@ Public Class frmMasterLocation
             frm.StartPosition = FormStartPosition.CenterScreen
             If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Cursor.Current = Cursors.WaitCursor
-
-                Dim tmp As Integer
-
-                tmp = 0
 
                 Dim xObj = frm.ObjectSelected
                 If xObj IsNot Nothing Then
@@ -227,9 +223,9 @@ Public Class frmMasterLocation
 
                 ' In dialog mode the saved code is handed back, and setting DialogResult closes
                 ' the modal form.
-                If _isOpenAsDialog.GetValueOrDefault(False) Then
+                If isOpenAsDialog.GetValueOrDefault(False) Then
 
-                    _returnCodeDialog = itemResult.Refer1Return
+                    returnCodeDialog = itemResult.Refer1Return
                     Me.DialogResult = Windows.Forms.DialogResult.OK
 
                 Else
@@ -276,10 +272,10 @@ Public Class frmMasterLocation
                 ' A Nothing Tag means a new location. Only new codes are checked for duplicates,
                 ' and only within the current warehouse.
                 If txtLocationCode.Tag Is Nothing Then 'New Item
-                    Dim xItemCode = txtLocationCode.Text.Trim
+                    Dim locationCode = txtLocationCode.Text.Trim
 
                     Dim qSource = m_context.tbl_mas_Locations.Where(Function(element) element.WhouseCode = g_current_warehouse.WhouseCode And
-                                                                                               element.LocationCode = xItemCode).Select(Function(element) element).FirstOrDefault
+                                                                                               element.LocationCode = locationCode).Select(Function(element) element).FirstOrDefault
                     If qSource IsNot Nothing Then 'Exist Record  '
                         MessageBox.Show("รหัสที่จัดเก็บนี้ มีอยู่ในระบบอยู่แล้ว", "ตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
                         Return True

@@ -148,13 +148,13 @@ Public Class frmMasterSupplier
                 Exit Sub
             End If
 
-            Dim vg = saveSOData()
-            If vg.value = True Then
-                MessageBox.Show(vg.message, "เรียบร้อย", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            Dim result = saveSOData()
+            If result.value = True Then
+                MessageBox.Show(result.message, "เรียบร้อย", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
                 m_context = New DataEntities()
-                BindingData((From element In m_context.tbl_mas_Supplier Where element.SupplierCode = vg.Refer1Return Select element).FirstOrDefault)
+                BindingData((From element In m_context.tbl_mas_Supplier Where element.SupplierCode = result.Refer1Return Select element).FirstOrDefault)
             Else
-                MessageBox.Show(vg.message, "ตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+                MessageBox.Show(result.message, "ตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)

@@ -74,7 +74,7 @@ Public Class frmMasterUnit
     ''' mode, and checks permissions last so the check can close the form or hide the save panel
     ''' after setup.
     ''' </summary>
-    Private Sub FrmMasterItem_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmMasterUnit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
             initialControl()
@@ -114,7 +114,7 @@ Public Class frmMasterUnit
     End Sub
 
 
-    Private Sub btnBrowseThickness_Click(sender As Object, e As EventArgs) Handles btnBrowseSaleCD.Click
+    Private Sub btnBrowseSaleCD_Click(sender As Object, e As EventArgs) Handles btnBrowseSaleCD.Click
         Try
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
             Dim frmSearch = New frmSearchData
@@ -133,7 +133,6 @@ Public Class frmMasterUnit
             frmSearch.StartPosition = FormStartPosition.CenterScreen
             If (frmSearch.ShowDialog() = DialogResult.OK) Then
                 System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
-                Dim curRowInt As Integer = 0
                 Dim objSelected = frmSearch.ObjectSelected
                 If objSelected IsNot Nothing Then
                     BindingData(objSelected)
@@ -216,23 +215,23 @@ Public Class frmMasterUnit
                 Exit Sub
             End If
 
-            Dim vm As ResultReturn = Me.saveSOData()
-            If vm.value Then
-                MessageBox.Show(vm.message, "เรียบร้อย", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            Dim result As ResultReturn = Me.saveSOData()
+            If result.value Then
+                MessageBox.Show(result.message, "เรียบร้อย", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
                 ' In dialog mode the saved code goes back to the caller through returnCodeDialog.
                 ' Setting DialogResult also ends the modal dialog.
                 If Me._isOpenAsDialog Then
-                    Me._returnCodeDialog = vm.Refer1Return
+                    Me._returnCodeDialog = result.Refer1Return
                     Me.DialogResult = Windows.Forms.DialogResult.OK
                 Else
                     ' The unit is re-read through a new context so the form shows the stored
                     ' values and audit fields rather than the instance cached in the old context.
                     m_context = New DataEntities
-                    Dim itemobj As tbl_mas_Units = m_context.tbl_mas_Units.Where(Function(element) element.UnitCode = vm.Refer1Return).Select(Function(element) element).FirstOrDefault
+                    Dim itemobj As tbl_mas_Units = m_context.tbl_mas_Units.Where(Function(element) element.UnitCode = result.Refer1Return).Select(Function(element) element).FirstOrDefault
                     Me.BindingData(itemobj)
                 End If
             Else
-                MessageBox.Show(vm.message, "ตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+                MessageBox.Show(result.message, "ตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
             End If
 
         Catch ex As Exception
@@ -261,8 +260,8 @@ Public Class frmMasterUnit
             ' A unit loaded for editing keeps its entity in the Tag, so an update is never
             ' rejected as a duplicate of itself.
             If Me.txtUnitCode.Tag Is Nothing Then
-                Dim vn As String = Me.txtUnitCode.Text.Trim
-                Dim objunit As tbl_mas_Units = m_context.tbl_mas_Units.Where(Function(element) element.UnitCode = vn).Select(Function(element) element).FirstOrDefault
+                Dim unitCode As String = Me.txtUnitCode.Text.Trim
+                Dim objunit As tbl_mas_Units = m_context.tbl_mas_Units.Where(Function(element) element.UnitCode = unitCode).Select(Function(element) element).FirstOrDefault
                 If objunit IsNot Nothing Then
                     MessageBox.Show("Code นี้มีอยู่ในระบบอยู่แล้ว", "ตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                     Return True
@@ -279,19 +278,19 @@ Public Class frmMasterUnit
     ''' warning.
     ''' </summary>
     Private Function saveSOData() As ResultReturn
-        Dim vm As New ResultReturn
+        Dim result As New ResultReturn
         Try
 
             Dim objeUnit As tbl_mas_Units
             Dim CurrentDate As Date = Now
-            Dim vn As String = Me.txtUnitCode.Text.Trim
-            objeUnit = m_context.tbl_mas_Units.Where(Function(element) element.UnitCode = vn).Select(Function(element) element).FirstOrDefault
+            Dim unitCode As String = Me.txtUnitCode.Text.Trim
+            objeUnit = m_context.tbl_mas_Units.Where(Function(element) element.UnitCode = unitCode).Select(Function(element) element).FirstOrDefault
             If objeUnit Is Nothing Then
                 objeUnit = New tbl_mas_Units
                 With objeUnit
                     ' A new unit gets one timestamp and one user for both the created and
                     ' last-updated fields.
-                    .UnitCode = vn
+                    .UnitCode = unitCode
                     .Description = Me.txtUnitName.Text.Trim
                     .Remark = Me.txtReamark.Text.Trim
                     .IsActive = Me.chkActive.Checked
@@ -315,18 +314,18 @@ Public Class frmMasterUnit
                 m_context.SaveChanges()
             End If
 
-            vm.message = "หน่วยนับ: " + objeUnit.UnitCode + "  has been saved."
-            vm.value = True
+            result.message = "หน่วยนับ: " + objeUnit.UnitCode + "  has been saved."
+            result.value = True
             ' Refer1Return carries the unit code so the caller can re-read the unit or return it
             ' from the dialog.
-            vm.Refer1Return = objeUnit.UnitCode
-            Return vm
+            result.Refer1Return = objeUnit.UnitCode
+            Return result
         Catch ex As Exception
             ' A failed save leaves its entities tracked; a fresh context lets the next save start clean.
             m_context = New DataEntities
-            vm.value = False
-            vm.message = ex.Message
-            Return vm
+            result.value = False
+            result.message = ex.Message
+            Return result
         End Try
     End Function
 

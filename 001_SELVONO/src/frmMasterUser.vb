@@ -42,7 +42,7 @@ Public Class frmMasterUser
             Throw ex
         End Try
     End Sub
-    Private Sub frmMasterProduc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMasterUser_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             InitialControlData()
             txtUserCode.Focus()

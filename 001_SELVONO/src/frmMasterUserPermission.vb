@@ -46,7 +46,7 @@ Public Class frmMasterUserPermission
         End Try
     End Sub
 
-    Private Sub frmMasterProduc_Load(sender As Object, e As System.EventArgs) Handles Me.Load
+    Private Sub frmMasterUserPermission_Load(sender As Object, e As System.EventArgs) Handles Me.Load
         Try
 
             InitialControlData()

@@ -51,7 +51,7 @@ Public Class frmMasterWarehouse
     End Sub
 #End Region
 
-    Private Sub FrmMasterItem_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frmMasterWarehouse_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
             Cursor.Current = Cursors.WaitCursor
 
@@ -106,7 +106,7 @@ Public Class frmMasterWarehouse
 
     End Sub
 
-    Private Sub btnBrowseThickness_Click(sender As Object, e As EventArgs) Handles btnBrowseSaleCD.Click
+    Private Sub btnBrowseSaleCD_Click(sender As Object, e As EventArgs) Handles btnBrowseSaleCD.Click
         Try
             Cursor.Current = Cursors.WaitCursor
             Dim frm As New frmSearchData
@@ -131,7 +131,6 @@ Public Class frmMasterWarehouse
 
             If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Cursor.Current = Cursors.WaitCursor
-                Dim rowEff As Integer = 0
 
 
                 ' The selected row is an entity from m_context, so a later save updates that same
@@ -232,22 +231,22 @@ Public Class frmMasterWarehouse
                 Exit Sub
             End If
 
-            Dim vg = saveSOData()
+            Dim result = saveSOData()
 
 
-            If vg.value = True Then
-                MessageBox.Show(vg.message, "เรียบร้อย", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            If result.value = True Then
+                MessageBox.Show(result.message, "เรียบร้อย", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
 
                 ' In dialog mode the saved code goes back to the caller through returnCodeDialog,
                 ' and setting DialogResult closes the form.
                 If isOpenAsDialog = True Then
-                    returnCodeDialog = vg.Refer1Return
+                    returnCodeDialog = result.Refer1Return
                     Me.DialogResult = Windows.Forms.DialogResult.OK
                 Else
                     '   New Context
                     m_context = New DataEntities()
                     Dim q = (From element In m_context.tbl_mas_Warehouse
-                             Where element.WhouseCode = vg.Refer1Return
+                             Where element.WhouseCode = result.Refer1Return
                              Select element).FirstOrDefault
 
                     BindingData(q)
@@ -255,7 +254,7 @@ Public Class frmMasterWarehouse
                 End If
 
             Else
-                MessageBox.Show(vg.message, "ตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+                MessageBox.Show(result.message, "ตรวจสอบ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
             End If
 
         Catch ex As Exception

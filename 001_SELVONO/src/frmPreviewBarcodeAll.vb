@@ -12,7 +12,7 @@ Public Class frmPreviewBarcodeAll
     Private m_report_85x60 As rptBarcodeSticker85x60 = New rptBarcodeSticker85x60()
 
     Public Property ItemProducts As List(Of tbl_mas_items)
-    Private Sub FrmPreviewBarcode_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frmPreviewBarcodeAll_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
             Cursor.Current = Cursors.WaitCursor
             ' This must run before globalConfig is read below.

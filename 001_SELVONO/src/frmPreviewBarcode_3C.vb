@@ -2,7 +2,7 @@ Public Class frmPreviewBarcode_3C
     Dim m_report1 As rptBarcodeSticker_3C = Nothing
     Public Property ItemProducts As List(Of tbl_mas_items)
 
-    Private Sub FrmPreviewBarcode_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmPreviewBarcode_3C_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Cursor.Current = Cursors.WaitCursor
 

@@ -16,7 +16,7 @@ Public Class frmPreviewPrintCompany
     End Property
 
 
-    Private Sub FrmPreviewBarcode_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPreviewPrintCompany_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Cursor.Current = Cursors.WaitCursor
 

@@ -17,7 +17,7 @@ Public Class frmPreviewPrintCustomer
 
     Public Property objCustomers As List(Of tbl_mas_Customers)
 
-    Private Sub FrmPreviewBarcode_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmPreviewPrintCustomer_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Cursor.Current = Cursors.WaitCursor
 
